@@ -1,0 +1,76 @@
+Partial Friend Class frmDesign
+    Inherits System.Windows.Forms.Form
+#Region "Windows フォーム デザイナで生成されたコード "
+
+
+    Public WithEvents picFontColor_1 As System.Windows.Forms.PictureBox
+    Public WithEvents cmbSize_1 As System.Windows.Forms.ComboBox
+    Public WithEvents cmbStyle_1 As System.Windows.Forms.ComboBox
+    Public WithEvents Command1_1 As System.Windows.Forms.Button
+    Public WithEvents _Label3_1 As System.Windows.Forms.Label
+    Public WithEvents _Label4_2 As System.Windows.Forms.Label
+    Public WithEvents _Label5_1 As System.Windows.Forms.Label
+    Public WithEvents _Label2_4 As System.Windows.Forms.Label
+    Public WithEvents _Label9_1 As System.Windows.Forms.Label
+    Public WithEvents lblFontName_1 As System.Windows.Forms.Label
+    Public WithEvents txtTitle As System.Windows.Forms.TextBox
+    Public WithEvents cmbSize_0 As System.Windows.Forms.ComboBox
+    Public WithEvents picFontColor_0 As System.Windows.Forms.PictureBox
+    Public WithEvents cmbAlign_0 As System.Windows.Forms.ComboBox
+    Public WithEvents cmbStyle_0 As System.Windows.Forms.ComboBox
+    Public WithEvents Command1_0 As System.Windows.Forms.Button
+    Public WithEvents _Label5_0 As System.Windows.Forms.Label
+    Public WithEvents _Label4_1 As System.Windows.Forms.Label
+    Public WithEvents _Label3_0 As System.Windows.Forms.Label
+    Public WithEvents _Label2_3 As System.Windows.Forms.Label
+    Public WithEvents _Label9_0 As System.Windows.Forms.Label
+    Public WithEvents lblFontName_0 As System.Windows.Forms.Label
+    Public WithEvents picCellColor As System.Windows.Forms.PictureBox
+    Public WithEvents cmbBorder As System.Windows.Forms.ComboBox
+    Public WithEvents cmbCellStyle As System.Windows.Forms.ComboBox
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Public WithEvents Label8 As System.Windows.Forms.Label
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents txtMinimumWidth As System.Windows.Forms.TextBox
+    Public WithEvents CheckCellWidth As System.Windows.Forms.CheckBox
+    Public WithEvents txtTDHeight As System.Windows.Forms.TextBox
+    Public WithEvents txtTableWidth As System.Windows.Forms.TextBox
+    Public WithEvents CheckTDHeight As System.Windows.Forms.CheckBox
+    Public WithEvents CheckTableWidth As System.Windows.Forms.CheckBox
+    Public WithEvents _Label10_2 As System.Windows.Forms.Label
+    Public WithEvents Label16 As System.Windows.Forms.Label
+    Public WithEvents _Label10_1 As System.Windows.Forms.Label
+    Public WithEvents _Label10_0 As System.Windows.Forms.Label
+    Public WithEvents cmbSize_4 As System.Windows.Forms.ComboBox
+    Public WithEvents cmbStyle_4 As System.Windows.Forms.ComboBox
+    Public WithEvents Command1_4 As System.Windows.Forms.Button
+    Public WithEvents _Label1_0 As System.Windows.Forms.Label
+    Public WithEvents _Label2_0 As System.Windows.Forms.Label
+    Public WithEvents _Label9_4 As System.Windows.Forms.Label
+    Public WithEvents lblFontName_4 As System.Windows.Forms.Label
+    Public WithEvents cmbSize_3 As System.Windows.Forms.ComboBox
+    Public WithEvents cmbStyle_3 As System.Windows.Forms.ComboBox
+    Public WithEvents Command1_3 As System.Windows.Forms.Button
+    Public WithEvents _Label2_2 As System.Windows.Forms.Label
+    Public WithEvents _Label1_2 As System.Windows.Forms.Label
+    Public WithEvents _Label9_3 As System.Windows.Forms.Label
+    Public WithEvents lblFontName_3 As System.Windows.Forms.Label
+    Public WithEvents Command1_5 As System.Windows.Forms.Button
+    Public WithEvents cmbStyle_5 As System.Windows.Forms.ComboBox
+    Public WithEvents cmbSize_5 As System.Windows.Forms.ComboBox
+    Public WithEvents lblFontName_5 As System.Windows.Forms.Label
+    Public WithEvents _Label9_5 As System.Windows.Forms.Label
+    Public WithEvents _Label2_5 As System.Windows.Forms.Label
+    Public WithEvents _Label1_3 As System.Windows.Forms.Label
+    Public WithEvents cmbSize_2 As System.Windows.Forms.ComboBox
+    Public WithEvents cmbStyle_2 As System.Windows.Forms.ComboBox
+    Public WithEvents Command1_2 As System.Windows.Forms.Button
+    Public WithEvents _Label1_1 As System.Windows.Forms.Label
+    Public WithEvents _Label2_1 As System.Windows.Forms.Label
+    Public WithEvents _Label9_2 As System.Windows.Forms.Label
+    Public WithEvents lblFontName_2 As System.Windows.Forms.Label
+    Public WithEvents cmdCancel As System.Windows.Forms.Button
+    Public WithEvents cmdOK As System.Windows.Forms.Button
+    Public WithEvents cmdDefault As System.Windows.Forms.Button
+#End Region
+End Class

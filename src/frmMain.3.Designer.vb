@@ -1,0 +1,56 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton9 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton10 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton11 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton12 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmbWeekName_3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbWeekName_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbWeekName_1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbWeekName_0 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbWeekName_4 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbText_0 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbText_4 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbText_3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbText_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbText_1 As System.Windows.Forms.ComboBox
+    Friend WithEvents picColor_0 As System.Windows.Forms.PictureBox
+    Friend WithEvents picColor_4 As System.Windows.Forms.PictureBox
+    Friend WithEvents picColor_3 As System.Windows.Forms.PictureBox
+    Friend WithEvents picColor_2 As System.Windows.Forms.PictureBox
+    Friend WithEvents picColor_1 As System.Windows.Forms.PictureBox
+    Friend WithEvents cmbImage_0 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbImage_4 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbImage_3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbImage_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbImage_1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents ComboYear As System.Windows.Forms.ComboBox
+    Friend WithEvents mnuChangePanel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEveryWeek1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEveryWeek2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDai1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDai2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDai3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDai4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDai5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGusu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKisu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKakusyu_Omote As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKakusyu_Ura As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTokutei As System.Windows.Forms.ToolStripMenuItem
+End Class
