@@ -59,8 +59,8 @@ Friend Class dlgReReg
         w_strLic = Replace(w_strLic, vbLf, "")
         w_strLic = Trim(w_strLic)
         If w_strLic = "AW85TGDR77MS" Then
-            result = SetReg(-2147483647, "Software\BelleTo\Gomical", "Flag", "HR45SR876")
-            result = SetReg(-2147483647, "Software\BelleTo\Gomical", "S", "0")
+            result = SetReg(-2147483647, "Software\MQ SolmeLor\Gomical", "Flag", "HR45SR876")
+            result = SetReg(-2147483647, "Software\MQ SolmeLor\Gomical", "S", "0")
             blnRegisted = True
             Me.Close()
         Else

@@ -36,8 +36,8 @@ Friend Class dlgRegist
         w_strKey = Replace(w_strKey, vbLf, "")
         w_strKey = Trim(w_strKey)
         If w_strKey = "AW85TGDR77MS" Then
-            result = SetReg(-2147483647, "Software\BelleTo\Gomical", "Flag", "HR45SR876")
-            result = SetReg(-2147483647, "Software\BelleTo\Gomical", "S", "0")
+            result = SetReg(-2147483647, "Software\MQ SolmeLor\Gomical", "Flag", "HR45SR876")
+            result = SetReg(-2147483647, "Software\MQ SolmeLor\Gomical", "S", "0")
             blnRegisted = True
             Close()
         Else

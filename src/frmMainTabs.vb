@@ -415,6 +415,66 @@ ErrorHandler:
         'エラーをクリア
         Err.Clear()
     End Sub
+
+    Private Sub PanelButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+            ToolStripButton1.Click, ToolStripButton2.Click, ToolStripButton3.Click, ToolStripButton4.Click, _
+            ToolStripButton5.Click, ToolStripButton6.Click, ToolStripButton7.Click, ToolStripButton8.Click, _
+            ToolStripButton9.Click, ToolStripButton10.Click, ToolStripButton11.Click, ToolStripButton12.Click, _
+            mnuEveryWeek1.Click, mnuEveryWeek2.Click, mnuDai1.Click, mnuDai2.Click, mnuDai3.Click, mnuDai4.Click, _
+            mnuDai5.Click, mnuGusu.Click, mnuKisu.Click, mnuKakusyu_Omote.Click, mnuKakusyu_Ura.Click, mnuTokutei.Click
+        Dim intNew As Integer = Array.IndexOf(PanelButtons(), sender) + 1
+        If intNew = 0 Then intNew = Array.IndexOf(PanelMenus(), sender) + 1
+
+        '表示中のパネルの内容を保存してから切り替える
+        SetValues()
+        intTabNumber = intNew
+        ChangePanel(intNew)
+    End Sub
+
+    Private Function PanelButtons() As ToolStripButton()
+        Return New ToolStripButton() {ToolStripButton1, ToolStripButton2, ToolStripButton3, ToolStripButton4, _
+            ToolStripButton5, ToolStripButton6, ToolStripButton7, ToolStripButton8, ToolStripButton9, _
+            ToolStripButton10, ToolStripButton11, ToolStripButton12}
+    End Function
+
+    Private Function PanelMenus() As ToolStripMenuItem()
+        Return New ToolStripMenuItem() {mnuEveryWeek1, mnuEveryWeek2, mnuDai1, mnuDai2, mnuDai3, mnuDai4, _
+            mnuDai5, mnuGusu, mnuKisu, mnuKakusyu_Omote, mnuKakusyu_Ura, mnuTokutei}
+    End Function
+
+    ''' <summary>
+    ''' パネルを表示する
+    ''' </summary>
+    Private Sub ChangePanel(ByVal intPanel As Integer)
+        SetTabColor(intPanel)
+        CheckPanelMenu(intPanel)
+        SetComboText()
+    End Sub
+
+    ''' <summary>
+    ''' 選択中のパネルのボタンを強調する
+    ''' </summary>
+    Private Sub SetTabColor(ByVal intPanel As Integer)
+        Dim buttons() As ToolStripButton = PanelButtons()
+        For i As Integer = 0 To buttons.Length - 1
+            buttons(i).Checked = (i + 1 = intPanel)
+            If buttons(i).Checked Then
+                buttons(i).BackColor = System.Drawing.Color.LightSkyBlue
+            Else
+                buttons(i).BackColor = System.Drawing.SystemColors.Control
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' パネルの切り替えメニューにチェックを付ける
+    ''' </summary>
+    Private Sub CheckPanelMenu(ByVal intPanel As Integer)
+        Dim menus() As ToolStripMenuItem = PanelMenus()
+        For i As Integer = 0 To menus.Length - 1
+            menus(i).Checked = (i + 1 = intPanel)
+        Next
+    End Sub
 #End Region
 
 #Region " ラベルコントロール作成関連 "
@@ -422,12 +482,169 @@ ErrorHandler:
 
 #Region " ComboBoxコントロール作成関連 "
 
+    Private Function RowCombos() As ComboBox()
+        Return New ComboBox() {cmbWeekName_0, cmbWeekName_1, cmbWeekName_2, cmbWeekName_3, cmbWeekName_4, _
+            cmbText_0, cmbText_1, cmbText_2, cmbText_3, cmbText_4, _
+            cmbImage_0, cmbImage_1, cmbImage_2, cmbImage_3, cmbImage_4}
+    End Function
+
+    ''' <summary>
+    ''' 曜日のリストをセットする
+    ''' </summary>
+    Private Sub SetWeekNameToCmb()
+        For Each cmb As ComboBox In New ComboBox() {cmbWeekName_0, cmbWeekName_1, cmbWeekName_2, cmbWeekName_3, cmbWeekName_4}
+            cmb.Items.Clear()
+            cmb.Items.AddRange(strWeekList)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' 日付(1～31)のリストをセットする
+    ''' </summary>
+    Private Sub SetDaysToCmb()
+        For Each cmb As ComboBox In New ComboBox() {cmbWeekName_0, cmbWeekName_1, cmbWeekName_2, cmbWeekName_3, cmbWeekName_4}
+            cmb.Items.Clear()
+            cmb.Items.Add("(なし)")
+            For i As Integer = 1 To 31
+                cmb.Items.Add(CStr(i))
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' 行の選択を解除する
+    ''' </summary>
+    Private Sub ClearCombos()
+        For Each cmb As ComboBox In RowCombos()
+            cmb.SelectedIndex = -1
+        Next
+    End Sub
+
+    Private Sub RowCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+            cmbWeekName_0.SelectedIndexChanged, cmbWeekName_1.SelectedIndexChanged, cmbWeekName_2.SelectedIndexChanged, _
+            cmbWeekName_3.SelectedIndexChanged, cmbWeekName_4.SelectedIndexChanged, _
+            cmbText_0.SelectedIndexChanged, cmbText_1.SelectedIndexChanged, cmbText_2.SelectedIndexChanged, _
+            cmbText_3.SelectedIndexChanged, cmbText_4.SelectedIndexChanged, _
+            cmbImage_0.SelectedIndexChanged, cmbImage_1.SelectedIndexChanged, cmbImage_2.SelectedIndexChanged, _
+            cmbImage_3.SelectedIndexChanged, cmbImage_4.SelectedIndexChanged
+        If blnAfterCmbSetted Then
+            SetValues()
+            SetChanged()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' 開いたファイルの分別の種類が一覧に無ければ追加する
+    ''' </summary>
+    Private Sub CheckExistStrCategory()
+        For i As Integer = 0 To 59
+            If strCmbText(i) <> "" And Array.IndexOf(strCategory, strCmbText(i)) < 0 Then
+                Dim intFree As Integer = Array.FindIndex(strCategory, Function(c) c = "")
+                If intFree < 0 Then Exit For
+                strCategory(intFree) = strCmbText(i)
+                For Each cmb As ComboBox In New ComboBox() {cmbText_0, cmbText_1, cmbText_2, cmbText_3, cmbText_4}
+                    cmb.Items.Add(strCmbText(i))
+                Next
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' 開いたファイルのアイコンがimgフォルダに無ければ知らせて外す
+    ''' </summary>
+    Private Sub CheckExistImage()
+        Dim strMissing As String = ""
+        For i As Integer = 0 To 59
+            If strCmbImage(i) <> "" AndAlso Not System.IO.File.Exists(strTargetFolder & strCmbImage(i)) Then
+                If InStr(strMissing, strCmbImage(i) & vbCrLf) = 0 Then strMissing &= strCmbImage(i) & vbCrLf
+                strCmbImage(i) = ""
+            End If
+        Next
+        If strMissing <> "" Then
+            MsgBox("次のアイコンが見つかりませんでした." & vbCrLf & strMissing & "アイコンの指定を解除します.", MsgBoxStyle.Exclamation, "ファイルを開く")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' 初回起動時に実行ファイルと同じフォルダのデータをデータフォルダへコピーする
+    ''' </summary>
+    Private Sub AppDataFilesCopy()
+        Dim strSource As String = My.Application.Info.DirectoryPath
+        Dim strFile As String
+
+        Try
+            System.IO.Directory.CreateDirectory(strAppDataPath & "\img")
+            strFile = Dir(strSource & "\img\", FileAttribute.Normal)
+            While strFile <> ""
+                If Not System.IO.File.Exists(strAppDataPath & "\img\" & strFile) Then
+                    System.IO.File.Copy(strSource & "\img\" & strFile, strAppDataPath & "\img\" & strFile)
+                End If
+                strFile = Dir()
+            End While
+            If System.IO.File.Exists(strSource & "\holiday.csv") And Not System.IO.File.Exists(strAppDataPath & "\holiday.csv") Then
+                System.IO.File.Copy(strSource & "\holiday.csv", strAppDataPath & "\holiday.csv")
+            End If
+        Catch ex As Exception
+            If dlgSplash.Visible Then dlgSplash.Close()
+            MsgBox("エラーが発生しました(AppDataFilesCopy)" & vbCrLf & "エラー番号: " & Str(Err.Number) & vbCrLf & "内容: " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "エラー情報")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' 作成したカレンダーを選択したブラウザで表示する
+    ''' </summary>
+    Private Sub ShowHtml()
+        If bytUsedBrowser <> 1 Then
+            ShowOrgBrowser()
+            Exit Sub
+        End If
+        If Dir(tempFileName) = "" Then
+            MsgBox("表示すべきデータがありません", MsgBoxStyle.Information, "ブラウザで表示")
+            Exit Sub
+        End If
+        Try
+            Process.Start(strBrowserPath, """" & New Uri("file://" & tempFileName).AbsoluteUri & """")
+        Catch ex As Exception
+            MsgBox("ブラウザを起動できませんでした." & vbCrLf & strBrowserPath & vbCrLf & "内容: " & ex.Message, MsgBoxStyle.Critical, "ブラウザで表示")
+        End Try
+    End Sub
+
+    Private Sub MenuItemGetHoliday_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemGetHoliday.Click
+        Dim ret As Boolean
+        ret = f_OpenUrl("http://download.example/index.html#gom", Me)
+    End Sub
+
+    ''' <summary>
+    ''' 変更ありとし、ファイルを開いていれば上書き保存を可能にする
+    ''' </summary>
+    Private Sub SetChanged()
+        blnChanged = True
+        If strGcmFile <> Nothing Then
+            Me.mnuSave.Enabled = True
+        End If
+    End Sub
 #End Region
 
 #Region " PictureBoxコントロール作成関連 "
+
+    Private Sub picColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+            picColor_0.Click, picColor_1.Click, picColor_2.Click, picColor_3.Click, picColor_4.Click
+        'dlgPaletteは10～14でpicColor_0～4に色を書き戻す
+        intWhoCallPalette = 10 + Array.IndexOf(New PictureBox() {picColor_0, picColor_1, picColor_2, picColor_3, picColor_4}, sender)
+        dlgPalette.ShowDialog()
+        SetValues()
+        SetChanged()
+    End Sub
 #End Region
 
 #Region " ComboBox コントロール作成関連 "
+
+    Private Sub ComboYear_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboYear.SelectedIndexChanged
+        'カレンダーの年を選択した時のイベント
+        If blnAfterComboYearSetted And bytSelectSetDate = 1 Then
+            SetChanged()
+        End If
+    End Sub
 #End Region
 
 End Class

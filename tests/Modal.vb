@@ -1,0 +1,40 @@
+''' <summary>
+''' Answers the modal dialogs and message boxes that a test's action opens: each modal form that
+''' shows is handed to the next answer, in order; one that no answer is left for is cancelled.
+''' </summary>
+Friend Module Modal
+
+    ''' <summary>Runs action on the UI thread and returns the modal forms it showed, by type name.</summary>
+    Function Answer(ByVal action As Action, ByVal ParamArray answers() As Action(Of Form)) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim handled As New HashSet(Of Form)
+        Dim queue As New Queue(Of Action(Of Form))(answers)
+        Using timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each f As Form In Application.OpenForms
+                        If f.Modal AndAlso f.Visible AndAlso handled.Add(f) Then
+                            seen.Add(f.GetType().Name)
+                            If queue.Count > 0 Then
+                                queue.Dequeue()(f)
+                            Else
+                                f.DialogResult = DialogResult.Cancel
+                            End If
+                            Exit For
+                        End If
+                    Next
+                End Sub
+            timer.Start()
+            action()
+            timer.Stop()
+        End Using
+        Application.DoEvents()
+        Return seen
+    End Function
+
+    ''' <summary>Closes a message box with the given answer.</summary>
+    Function Reply(ByVal result As DialogResult) As Action(Of Form)
+        Return Sub(f) f.DialogResult = result
+    End Function
+
+End Module
