@@ -21,5 +21,11 @@ Friend Class dlgSplash
     Private Sub dlgSplash_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' The error paths close the splash early, so the main window is enabled whoever closes it.
         frmMain.Enabled = True
+        ' Mono's Windows Forms keeps the native window of a main form that was disabled while it
+        ' loaded disabled after Enabled turns True again, so its XplatUI layer is told directly.
+        Dim xplat As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
+        If xplat IsNot Nothing Then
+            xplat.GetMethod("EnableWindow", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).Invoke(Nothing, New Object() {frmMain.Handle, True})
+        End If
     End Sub
 End Class

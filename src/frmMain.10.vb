@@ -924,9 +924,9 @@ Partial Friend Class frmMain
         ' Tells Internet Explorer to render the page in IE7 mode.
         strOutputSTR(intLineCounter) = "<meta http-equiv=""X-UA-Compatible"" content=""IE=EmulateIE7"">"
         intLineCounter = intLineCounter + 1
-        ' Declares Shift_JIS, so the file's bytes must be in that encoding for the Japanese labels
-        ' to display.
-        strOutputSTR(intLineCounter) = "<meta http-equiv=""content-type"" content=""text/html; charset=shift_jis"">"
+        ' Declares the encoding that FileOpen writes the file in (the system's), so the Japanese labels
+        ' display.
+        strOutputSTR(intLineCounter) = "<meta http-equiv=""content-type"" content=""text/html; charset=" & System.Text.Encoding.Default.WebName & """>"
         intLineCounter = intLineCounter + 1
         strOutputSTR(intLineCounter) = "<title>" & mdlVirgo.strTitleString & "</title>"
         intLineCounter = intLineCounter + 1

@@ -92,6 +92,7 @@ Module mdlVirgo
         Dim lines As New List(Of String)
         If File.Exists(strPath) Then lines.AddRange(File.ReadAllLines(strPath, System.Text.Encoding.Default))
         Dim intSection As Integer = -1
+        Dim intKey As Integer = -1
         Dim intEnd As Integer = lines.Count
         For i As Integer = 0 To lines.Count - 1
             Dim strT As String = lines(i).Trim()
@@ -103,22 +104,27 @@ Module mdlVirgo
                 If String.Compare(strT.Substring(1, strT.Length - 2).Trim(), strSection, True) = 0 Then intSection = i
             ElseIf intSection >= 0 And strT.Contains("=") Then
                 If String.Compare(strT.Substring(0, strT.IndexOf("="c)).Trim(), strKey, True) = 0 Then
-                    lines(i) = strKey & "=" & strValue
-                    File.WriteAllLines(strPath, lines, System.Text.Encoding.Default)
-                    Return 1
+                    intKey = i
+                    Exit For
                 End If
             End If
         Next
-        If intSection < 0 Then
-            lines.Add("[" & strSection & "]")
-            intEnd = lines.Count
+        If intKey >= 0 Then
+            lines(intKey) = strKey & "=" & strValue
+        Else
+            If intSection < 0 Then
+                lines.Add("[" & strSection & "]")
+                intSection = lines.Count - 1
+                intEnd = lines.Count
+            End If
+            ' Added after the section's last entry, before any blank lines that close it.
+            Do While intEnd - 1 > intSection AndAlso lines(intEnd - 1).Trim() = ""
+                intEnd -= 1
+            Loop
+            lines.Insert(intEnd, strKey & "=" & strValue)
         End If
-        ' Added after the section's last entry, before any blank lines that close it.
-        Do While intEnd - 1 > intSection AndAlso lines(intEnd - 1).Trim() = ""
-            intEnd -= 1
-        Loop
-        lines.Insert(intEnd, strKey & "=" & strValue)
-        File.WriteAllLines(strPath, lines, System.Text.Encoding.Default)
+        ' Written as FileOpen/PrintLine write: the system's encoding, no byte order mark.
+        File.WriteAllBytes(strPath, System.Text.Encoding.Default.GetBytes(String.Join(vbCrLf, lines) & vbCrLf))
         Return 1
     End Function
 
