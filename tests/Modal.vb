@@ -32,6 +32,25 @@ Friend Module Modal
         Return seen
     End Function
 
+    ''' <summary>Types a path into a file dialog and accepts it.</summary>
+    Function FileName(ByVal path As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim box As ComboBox = Controls(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                   box.Text = path
+                   CType(f.AcceptButton, Button).PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Every control on a form, nested ones included.</summary>
+    Function Controls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controls(c)))
+    End Function
+
+    ''' <summary>The text of a message box (Mono draws it itself and keeps it in a field).</summary>
+    Function MessageText(ByVal f As Form) As String
+        Return CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f))
+    End Function
+
     ''' <summary>Closes a message box with the given answer.</summary>
     Function Reply(ByVal result As DialogResult) As Action(Of Form)
         Return Sub(f) f.DialogResult = result

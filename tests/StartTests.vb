@@ -8,7 +8,7 @@ Public Class StartTests
 
         CollectionAssert.AreEqual({"dlgInfo"}, App.StartDialogs)
         Assert.IsTrue(main.Enabled, "the splash enables the main window")
-        StringAssert.Contains("試用を開始しました", main.Text)
+        StringAssert.Contains("試用を開始しました", App.StartTitle)
         Assert.AreEqual("7", GetReg(-2147483647, KEY, "Flag"))
         Assert.AreEqual(Today, String2Date(GetReg(-2147483647, KEY, "S")))
     End Sub
