@@ -9,25 +9,44 @@ Friend Module Modal
         Dim seen As New List(Of String)
         Dim handled As New HashSet(Of Form)
         Dim queue As New Queue(Of Action(Of Form))(answers)
-        Using timer As New Timer With {.Interval = 100}
-            AddHandler timer.Tick,
-                Sub()
-                    For Each f As Form In Application.OpenForms
-                        If f.Modal AndAlso f.Visible AndAlso handled.Add(f) Then
-                            seen.Add(f.GetType().Name)
-                            If queue.Count > 0 Then
-                                queue.Dequeue()(f)
-                            Else
-                                f.DialogResult = DialogResult.Cancel
-                            End If
-                            Exit For
-                        End If
-                    Next
+        Dim timers As New List(Of Timer)
+        Dim watch As Action = Nothing
+        ' A timer does not tick again while its own Tick runs, so each answer is watched over by a
+        ' new timer that answers the modal forms it opens in turn.
+        watch = Sub()
+                    Dim timer As New Timer With {.Interval = 100}
+                    timers.Add(timer)
+                    AddHandler timer.Tick,
+                        Sub()
+                            For Each f As Form In Application.OpenForms
+                                If f.Modal AndAlso f.Visible AndAlso handled.Add(f) Then
+                                    seen.Add(f.GetType().Name)
+                                    ' A dialog shown again (default instances are reused) is answered again.
+                                    Dim shown As Form = f
+                                    Dim forget As EventHandler = Nothing
+                                    forget = Sub()
+                                                 handled.Remove(shown)
+                                                 RemoveHandler shown.VisibleChanged, forget
+                                             End Sub
+                                    AddHandler f.VisibleChanged, forget
+                                    timer.Stop()
+                                    watch()
+                                    If queue.Count > 0 Then
+                                        queue.Dequeue()(f)
+                                    Else
+                                        f.DialogResult = DialogResult.Cancel
+                                    End If
+                                    Exit For
+                                End If
+                            Next
+                        End Sub
+                    timer.Start()
                 End Sub
-            timer.Start()
-            action()
-            timer.Stop()
-        End Using
+        watch()
+        action()
+        For Each timer As Timer In timers
+            timer.Dispose()
+        Next
         Application.DoEvents()
         Return seen
     End Function

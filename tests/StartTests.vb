@@ -2,7 +2,7 @@ Public Class StartTests
 
     Private Const KEY As String = "Software\MQ SolmeLor\Gomical"
 
-    <Test>
+    <Test, Order(1)>
     Public Sub FirstStartBeginsTheTrialAndOpensTheMainWindow()
         Dim main As frmMain = App.Main()
 
@@ -11,6 +11,50 @@ Public Class StartTests
         StringAssert.Contains("試用を開始しました", App.StartTitle)
         Assert.AreEqual("7", GetReg(-2147483647, KEY, "Flag"))
         Assert.AreEqual(Today, String2Date(GetReg(-2147483647, KEY, "S")))
+    End Sub
+
+    <Test, Order(2)>
+    Public Sub RegisteringRefusesAWrongKeyAndKeepsTheRightOneWhereStartUpReadsIt()
+        Dim main As frmMain = App.Main()
+        Dim flagAfterWrongKey As String = Nothing
+
+        Dim seen As List(Of String) = Modal.Answer(
+            Sub() main.mnuReg.PerformClick(),
+            Sub(f)
+                Dim dialog As dlgRegist = CType(f, dlgRegist)
+                dialog.txtRegist.Text = "WRONG-KEY"
+                dialog.OKButton.PerformClick()
+                flagAfterWrongKey = GetReg(-2147483647, KEY, "Flag")
+                dialog.txtRegist.Text = " AW85TGDR77MS" & vbCrLf
+                dialog.OKButton.PerformClick()
+            End Sub,
+            Modal.Reply(DialogResult.OK))
+
+        CollectionAssert.AreEqual({"dlgRegist", "MessageBoxForm"}, seen)
+        Assert.AreEqual("7", flagAfterWrongKey, "a wrong key leaves the trial as it was")
+        Assert.AreEqual("HR45SR876", GetReg(-2147483647, KEY, "Flag"))
+        StringAssert.Contains("ご登録ありがとうございました", main.Text)
+        Assert.IsFalse(main.mnuReg.Enabled)
+    End Sub
+
+    <Test>
+    Public Sub OneTimeTrialIsGrantedOnlyOnOK()
+        Dim afterCancel As Boolean = True
+
+        Dim seen As List(Of String) = Modal.Answer(
+            Sub() Global.GomicalEx.My.MyProject.Forms.dlgReReg.ShowDialog(),
+            Sub(f)
+                CType(f, dlgReReg).cmdOneTime.PerformClick()
+                afterCancel = blnOneTime
+                CType(f, dlgReReg).cmdOneTime.PerformClick()
+            End Sub,
+            Sub(f) CType(f, dlgOneTime).CancelButton_Renamed.PerformClick(),
+            Sub(f) CType(f, dlgOneTime).OKButton.PerformClick())
+
+        CollectionAssert.AreEqual({"dlgReReg", "dlgOneTime", "dlgOneTime"}, seen)
+        Assert.IsFalse(afterCancel)
+        Assert.IsTrue(blnOneTime)
+        Assert.IsFalse(Global.GomicalEx.My.MyProject.Forms.dlgReReg.Visible, "dlgReReg closes once the one-time trial is taken")
     End Sub
 
 End Class
