@@ -14,6 +14,19 @@ Public Class StartTests
     End Sub
 
     <Test, Order(2)>
+    Public Sub LaterStartShowsTheDaysLeftOfTheTrial()
+        App.Main()
+        Dim later As New frmMain()
+
+        Dim seen As List(Of String) = Modal.Answer(Sub() later.Show())
+        Dim title As String = later.Text
+        later.Dispose()
+
+        CollectionAssert.IsEmpty(seen)
+        StringAssert.Contains("試用期間はあと7日です", title)
+    End Sub
+
+    <Test, Order(3)>
     Public Sub RegisteringRefusesAWrongKeyAndKeepsTheRightOneWhereStartUpReadsIt()
         Dim main As frmMain = App.Main()
         Dim flagAfterWrongKey As String = Nothing
