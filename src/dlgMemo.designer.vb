@@ -56,7 +56,7 @@ Partial Class dlgMemo
 		Me.txtMemo.BackColor = System.Drawing.SystemColors.Window
 		Me.txtMemo.Cursor = System.Windows.Forms.Cursors.IBeam
 		Me.txtMemo.ForeColor = System.Drawing.SystemColors.WindowText
-		Me.txtMemo.Location = New System.Drawing.Point(8, 4)
+		Me.txtMemo.Location = New System.Drawing.Point(8, 28)
 		Me.txtMemo.MaxLength = 1000
 		Me.txtMemo.Multiline = True
 		Me.txtMemo.Name = "txtMemo"
@@ -72,7 +72,7 @@ Partial Class dlgMemo
 		Me.CancelButton_Renamed.Cursor = System.Windows.Forms.Cursors.Default
 		Me.CancelButton_Renamed.DialogResult = System.Windows.Forms.DialogResult.Cancel
 		Me.CancelButton_Renamed.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.CancelButton_Renamed.Location = New System.Drawing.Point(360, 216)
+		Me.CancelButton_Renamed.Location = New System.Drawing.Point(360, 240)
 		Me.CancelButton_Renamed.Name = "CancelButton_Renamed"
 		Me.CancelButton_Renamed.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.CancelButton_Renamed.Size = New System.Drawing.Size(97, 25)
@@ -85,7 +85,7 @@ Partial Class dlgMemo
 		Me.OKButton.BackColor = System.Drawing.SystemColors.Control
 		Me.OKButton.Cursor = System.Windows.Forms.Cursors.Default
 		Me.OKButton.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.OKButton.Location = New System.Drawing.Point(216, 216)
+		Me.OKButton.Location = New System.Drawing.Point(216, 240)
 		Me.OKButton.Name = "OKButton"
 		Me.OKButton.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.OKButton.Size = New System.Drawing.Size(137, 25)
@@ -147,7 +147,7 @@ Partial Class dlgMemo
 		Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
 		Me.BackColor = System.Drawing.SystemColors.Control
 		Me.CancelButton = Me.CancelButton_Renamed
-		Me.ClientSize = New System.Drawing.Size(468, 250)
+		Me.ClientSize = New System.Drawing.Size(468, 274)
 		Me.Controls.Add(Me.txtMemo)
 		Me.Controls.Add(Me.CancelButton_Renamed)
 		Me.Controls.Add(Me.OKButton)
@@ -156,6 +156,7 @@ Partial Class dlgMemo
 		Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
 		Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
 		Me.Location = New System.Drawing.Point(184, 270)
+		Me.MainMenuStrip = Me.MainMenu1
 		Me.MaximizeBox = False
 		Me.MinimizeBox = False
 		Me.Name = "dlgMemo"
