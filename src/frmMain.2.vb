@@ -383,6 +383,7 @@ L0:
 		ToolStripButton1.Checked = True
 		intTabNumber = 1
 		SetTabColor(1)
+		CheckPanelMenu(1)
 		SetComboText()
 		
 		'年月をデフォルトに

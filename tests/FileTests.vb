@@ -140,6 +140,33 @@ Public Class FileTests
     End Sub
 
     <Test>
+    Public Sub NewAnsweredYesButGivenNoNameKeepsTheCalendar()
+        Files.SetRow(0, "月", "燃やせるごみ")
+
+        Dim seen As List(Of String) = Modal.Answer(Sub() main.mnuNew.PerformClick(),
+                                                   Modal.Reply(DialogResult.Yes), Modal.Reply(DialogResult.Cancel))
+
+        Assert.AreEqual(2, seen.Count, "the question, then the save dialog")
+        Assert.AreEqual("燃やせるごみ", strCmbText(0), "nothing saved, so nothing cleared")
+        Assert.AreEqual("燃やせるごみ", main.cmbText_0.Text)
+        Assert.AreEqual(1, Files.NewCalendarQuestions().Count, "still changed")
+    End Sub
+
+    <Test>
+    Public Sub NewShowsTheFirstPanel()
+        main.mnuTokutei.PerformClick()
+        Assert.IsTrue(main.mnuTokutei.Checked)
+
+        App.NewCalendar()
+
+        Assert.IsTrue(main.ToolStripButton1.Checked)
+        Assert.IsFalse(main.ToolStripButton12.Checked)
+        Assert.IsTrue(main.mnuEveryWeek1.Checked, "パネルの切り替え checks 毎週(1)")
+        Assert.IsFalse(main.mnuTokutei.Checked)
+        Assert.AreEqual("毎週○曜日", main.LabelRule.Text)
+    End Sub
+
+    <Test>
     Public Sub NewAnsweredYesSavesTheOpenFile()
         Files.SetRow(0, "月", "燃やせるごみ")
         Dim path As String = IO.Path.Combine(folder, "open.gcm")
