@@ -336,8 +336,6 @@ L0:
 					Me.mnuSave.Enabled = True
 				End If
 				ReadMemo()
-			Else
-				blnChanged = False
 			End If
 			
 		Catch ex As Exception

@@ -58,6 +58,18 @@ Public Class MemoTests
     End Sub
 
     <Test>
+    Public Sub CancellingTheRelationDialogLeavesTheCalendarAsItWas()
+        Files.SetRow(0, "月", "燃やせるごみ")
+
+        Dim seen As List(Of String) = Modal.Answer(Sub() main.mnuMRelation.PerformClick(), Modal.Reply(DialogResult.Cancel))
+
+        Assert.AreEqual(1, seen.Count)
+        Assert.AreEqual("", strMemoFile)
+        Assert.IsFalse(main.mnuCancelR.Enabled)
+        Assert.AreEqual(1, Files.NewCalendarQuestions().Count, "the changed row is still asked about")
+    End Sub
+
+    <Test>
     Public Sub TheMemoLinkIsKeptInTheCalendarFile()
         Dim gcm As String = Path.Combine(folder, "memo.gcm")
         Modal.Answer(Sub() main.mnuSaveAs.PerformClick(), Modal.FileName(gcm))
