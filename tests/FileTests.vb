@@ -31,7 +31,7 @@ Public Class FileTests
         Files.SetRow(0, "15", "粗大ごみ")
         Dim path As String = IO.Path.Combine(folder, "うちのごみ.gcm")
 
-        Dim seen As List(Of String) = Modal.Answer(Sub() main.mnuSaveAs.PerformClick(), Modal.FileName(path))
+        Dim seen As List(Of String) = Files.SaveAs(path)
 
         Assert.AreEqual(1, seen.Count, "only the save dialog")
         Assert.AreEqual("分別ゴミの日カレンダー作成 EX [うちのごみ.gcm]", main.Text)
@@ -50,7 +50,7 @@ Public Class FileTests
 
         Assert.AreEqual("", strCmbText(0), "新規作成 clears the rows")
         Assert.AreEqual("分別ゴミの日カレンダー作成 EX [新規]", main.Text)
-        seen = Modal.Answer(Sub() main.mnuOpen.PerformClick(), Modal.FileName(path))
+        seen = Files.Open(path)
 
         Assert.AreEqual(1, seen.Count, "only the open dialog")
         Assert.AreEqual(path, main.strGcmFile)
@@ -76,7 +76,7 @@ Public Class FileTests
     Public Sub SaveWritesAChangedRowToTheOpenFile()
         Files.SetRow(0, "月", "燃やせるごみ")
         Dim path As String = IO.Path.Combine(folder, "save.gcm")
-        Modal.Answer(Sub() main.mnuSaveAs.PerformClick(), Modal.FileName(path))
+        Files.SaveAs(path)
         Assert.IsFalse(main.mnuSave.Enabled)
 
         Files.SetRow(2, "金", "ペットボトル")
@@ -112,7 +112,7 @@ Public Class FileTests
     Public Sub NewAnsweredNoClearsWithoutSaving()
         Files.SetRow(0, "月", "燃やせるごみ")
         Dim path As String = IO.Path.Combine(folder, "no.gcm")
-        Modal.Answer(Sub() main.mnuSaveAs.PerformClick(), Modal.FileName(path))
+        Files.SaveAs(path)
         Files.SetRow(0, "火", "空きびん")
 
         Dim seen As List(Of String) = Modal.Answer(Sub() main.mnuNew.PerformClick(), Modal.Reply(DialogResult.No))
@@ -170,7 +170,7 @@ Public Class FileTests
     Public Sub NewAnsweredYesSavesTheOpenFile()
         Files.SetRow(0, "月", "燃やせるごみ")
         Dim path As String = IO.Path.Combine(folder, "open.gcm")
-        Modal.Answer(Sub() main.mnuSaveAs.PerformClick(), Modal.FileName(path))
+        Files.SaveAs(path)
         Files.SetRow(1, "土", "乾電池")
 
         Dim seen As List(Of String) = Modal.Answer(Sub() main.mnuNew.PerformClick(), Modal.Reply(DialogResult.Yes))
@@ -265,13 +265,13 @@ Public Class FileTests
         main.cmb月.Text = month
         Files.SetRow(0, "月", "燃やせるごみ")
         Dim path As String = IO.Path.Combine(folder, "dated.gcm")
-        Modal.Answer(Sub() main.mnuSaveAs.PerformClick(), Modal.FileName(path))
+        Files.SaveAs(path)
 
         Assert.AreEqual(year, GetIniFile(path, "Date", "Year"))
         Assert.AreEqual(month, GetIniFile(path, "Date", "Month"))
         App.NewCalendar()
         Assert.AreEqual(CStr(Today.Year), main.ComboYear.Text)
-        Modal.Answer(Sub() main.mnuOpen.PerformClick(), Modal.FileName(path))
+        Files.Open(path)
         Assert.AreEqual(year, main.ComboYear.Text)
         Assert.AreEqual(month, main.cmb月.Text)
         Assert.IsFalse(main.mnuSave.Enabled)
@@ -304,7 +304,7 @@ Public Class FileTests
         SetIniFile(path, "Date", "Month", CStr(Today.Month Mod 12 + 1))
         SetIniFile(path, "Category", "0", "燃やせるごみ")
 
-        Modal.Answer(Sub() main.mnuOpen.PerformClick(), Modal.FileName(path))
+        Files.Open(path)
 
         Assert.AreEqual("燃やせるごみ", main.cmbText_0.Text)
         Assert.AreEqual(CStr(Today.Year), main.ComboYear.Text, "the year shown is this year")
@@ -314,7 +314,7 @@ Public Class FileTests
         Assert.IsFalse(main.mnuSave.Enabled, "without the option the year and month are no change")
 
         Dim saved As String = IO.Path.Combine(folder, "saved.gcm")
-        Modal.Answer(Sub() main.mnuSaveAs.PerformClick(), Modal.FileName(saved))
+        Files.SaveAs(saved)
         Assert.AreEqual("燃やせるごみ", GetIniFile(saved, "Category", "0"))
         Assert.AreEqual("", GetIniFile(saved, "Date", "Year"))
         Assert.AreEqual("", GetIniFile(saved, "Date", "Month"))
@@ -349,6 +349,21 @@ Friend Module Files
                          palette.OKButton.PerformClick()
                      End Sub)
     End Sub
+
+    ''' <summary>ファイル→名前を付けて保存 to the path; returns the dialogs shown.</summary>
+    Function SaveAs(ByVal path As String) As List(Of String)
+        Return Modal.Answer(Sub() App.Main().mnuSaveAs.PerformClick(), Modal.FileName(path))
+    End Function
+
+    ''' <summary>ファイル→開く on the path, the calendar not changed before; returns the dialogs shown.</summary>
+    Function Open(ByVal path As String) As List(Of String)
+        Return Modal.Answer(Sub() App.Main().mnuOpen.PerformClick(), Modal.FileName(path))
+    End Function
+
+    ''' <summary>ファイル→メモファイルの関連付け with the memo file; returns the dialogs shown.</summary>
+    Function RelateMemo(ByVal path As String) As List(Of String)
+        Return Modal.Answer(Sub() App.Main().mnuMRelation.PerformClick(), Modal.FileName(path))
+    End Function
 
     ''' <summary>A click on a control that has no PerformClick (a picture box).</summary>
     Sub Click(ByVal c As Control)

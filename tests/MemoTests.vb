@@ -30,7 +30,7 @@ Public Class MemoTests
         Assert.AreEqual("メモファイル : (関連付けなし)", main.StatusBar1.Items(0).Text)
         Assert.IsFalse(main.mnuCancelR.Enabled)
 
-        Dim seen As List(Of String) = Modal.Answer(Sub() main.mnuMRelation.PerformClick(), Modal.FileName(memoPath))
+        Dim seen As List(Of String) = Files.RelateMemo(memoPath)
 
         Assert.AreEqual(1, seen.Count, "only the open dialog")
         Assert.AreEqual(memoPath, strMemoFile)
@@ -72,10 +72,10 @@ Public Class MemoTests
     <Test>
     Public Sub TheMemoLinkIsKeptInTheCalendarFile()
         Dim gcm As String = Path.Combine(folder, "memo.gcm")
-        Modal.Answer(Sub() main.mnuSaveAs.PerformClick(), Modal.FileName(gcm))
+        Files.SaveAs(gcm)
         Assert.AreEqual("", GetIniFile(gcm, "Memo", "Path"))
 
-        Modal.Answer(Sub() main.mnuMRelation.PerformClick(), Modal.FileName(memoPath))
+        Files.RelateMemo(memoPath)
         Assert.IsTrue(main.mnuSave.Enabled, "a new memo link is a change to save")
         main.mnuSave.PerformClick()
         Assert.AreEqual(memoPath, GetIniFile(gcm, "Memo", "Path"))
@@ -83,7 +83,7 @@ Public Class MemoTests
         App.NewCalendar()
         Assert.AreEqual("", strMemoFile, "新規作成 drops the link")
         Assert.AreEqual("メモファイル : (関連付けなし)", main.StatusBar1.Items(0).Text)
-        Modal.Answer(Sub() main.mnuOpen.PerformClick(), Modal.FileName(gcm))
+        Files.Open(gcm)
 
         Assert.AreEqual(memoPath, strMemoFile)
         Assert.AreEqual("メモファイル : ごみメモ.mmo", main.StatusBar1.Items(0).Text)
@@ -92,7 +92,7 @@ Public Class MemoTests
 
         File.Delete(memoPath)
         App.NewCalendar()
-        Modal.Answer(Sub() main.mnuOpen.PerformClick(), Modal.FileName(gcm))
+        Files.Open(gcm)
 
         Assert.AreEqual("", strMemoFile, "a memo file that is gone is not linked")
         Assert.AreEqual("メモファイル : (関連付けなし)", main.StatusBar1.Items(0).Text)
@@ -102,7 +102,7 @@ Public Class MemoTests
 
     <Test>
     Public Sub TheMemoIsShownUnderTheCalendarWhenTheDesignSaysSo()
-        Modal.Answer(Sub() main.mnuMRelation.PerformClick(), Modal.FileName(memoPath))
+        Files.RelateMemo(memoPath)
         Dim page As String = App.MakeCalendar(Today.Year, Today.Month)
         StringAssert.DoesNotContain("<div id=""memo"">", page, "not by default")
         StringAssert.DoesNotContain("資源ごみは第２土曜日", page)
@@ -113,11 +113,11 @@ Public Class MemoTests
         StringAssert.Contains("</table>" & vbLf & "<br>" & vbLf & "<div id=""memo"">" & vbLf & "メモ:<br>資源ごみは第２土曜日<br>" & vbLf & "</div>", page.Replace(vbCrLf, vbLf))
 
         Dim gcm As String = Path.Combine(folder, "output.gcm")
-        Modal.Answer(Sub() main.mnuSaveAs.PerformClick(), Modal.FileName(gcm))
+        Files.SaveAs(gcm)
         Assert.AreEqual("1", GetIniFile(gcm, "Memo", "OP"), "the calendar file keeps the choice")
         App.NewCalendar()
         StringAssert.DoesNotContain("<div id=""memo"">", App.MakeCalendar(Today.Year, Today.Month), "a new calendar has none")
-        Modal.Answer(Sub() main.mnuOpen.PerformClick(), Modal.FileName(gcm))
+        Files.Open(gcm)
         StringAssert.Contains("資源ごみは第２土曜日", App.MakeCalendar(Today.Year, Today.Month))
 
         SetMemoOutput(False)
@@ -168,7 +168,7 @@ Public Class MemoTests
     Public Sub TheMemoDialogOpensAndSavesAnotherMemoWithoutRelatingIt()
         Dim other As String = Path.Combine(folder, "other.mmo")
         File.WriteAllText(other, "メモ:" & vbCrLf & "びんは水曜日" & vbCrLf)
-        Modal.Answer(Sub() main.mnuMRelation.PerformClick(), Modal.FileName(memoPath))
+        Files.RelateMemo(memoPath)
         Dim shown As String = "", title As String = "", opened As String = "", titleOpened As String = ""
         Dim saveBefore, saveAfterEdit, saveAfterSave As Boolean
 
@@ -209,7 +209,7 @@ Public Class MemoTests
 
     <Test>
     Public Sub CancelOnTheMemoDialogWritesNothing()
-        Modal.Answer(Sub() main.mnuMRelation.PerformClick(), Modal.FileName(memoPath))
+        Files.RelateMemo(memoPath)
 
         Dim seen As List(Of String) = Modal.Answer(Sub() main.mnuMemo.PerformClick(),
                                                    Sub(f)
@@ -226,7 +226,7 @@ Public Class MemoTests
 
     <Test>
     Public Sub NewMemoSavesTheShownMemoFirstAndStartsAnEmptyOne()
-        Modal.Answer(Sub() main.mnuMRelation.PerformClick(), Modal.FileName(memoPath))
+        Files.RelateMemo(memoPath)
         Dim text As String = "", title As String = ""
 
         Modal.Answer(Sub() main.mnuMemo.PerformClick(),
