@@ -83,8 +83,7 @@ ErrorHandler:
 
     ''' <summary>
     ''' Returns 6 to let the caller go on, or vbCancel to stop it. 6 is returned when nothing
-    ''' changed, when the user answers No, and after a save; vbCancel also when the user answers
-    ''' Yes but gives no file name.
+    ''' changed, when the user answers No, and after a save.
     ''' </summary>
     Private Function CheckChanged() As Short
         Dim intAns As Short
@@ -108,9 +107,6 @@ ErrorHandler:
                             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                                 strGcmFile = SaveFileDialog1.FileName
                                 WriteGcmFile()
-                            Else
-                                ' No name, so nothing was saved: stop, as for キャンセル.
-                                CheckChanged = vbCancel
                             End If
                         End With
                     Else
