@@ -29,11 +29,13 @@ Public Class dlgBrowser
         End If
 
         ' The path is kept only if the label is non-empty and the file still exists; otherwise it
-        ' is cleared and the dialog shows the recommended choice again.
+        ' is cleared, the print browser is used (as GetInitial does on start) and the dialog shows
+        ' the recommended choice again.
         If lblBRPath.Text <> "" And Dir(lblBRPath.Text) <> "" Then
             strBrowserPath = lblBRPath.Text
         Else
             strBrowserPath = ""
+            bytUsedBrowser = 0
             RadioButton1.Checked = True
             RadioButton2.Text = "その他のブラウザ"
         End If

@@ -29,6 +29,13 @@ Partial Friend Class frmDesign
         strFontName(4) = lblFontName_4.Text
         strFontName(5) = lblFontName_5.Text
         strFontName(6) = lblFontName_6.Text
+        strFontStyle(0) = cmbStyle_0.Text
+        strFontStyle(1) = cmbStyle_1.Text
+        strFontStyle(2) = cmbStyle_2.Text
+        strFontStyle(3) = cmbStyle_3.Text
+        strFontStyle(4) = cmbStyle_4.Text
+        strFontStyle(5) = cmbStyle_5.Text
+        strFontStyle(6) = cmbStyle_6.Text
         ' Each size label maps to the HTML font size scale 1 to 7. Text that matches no label has
         ' no Case Else, so strFontSize keeps its earlier value for that slot.
         Select Case cmbSize_0.Text
@@ -144,7 +151,7 @@ Partial Friend Class frmDesign
                 strFontSize(6) = "7"
         End Select
         ' Only two alignments and three font colours are collected. The other font slots carry a
-        ' name and a size only.
+        ' name, a size and a style only.
         strFontAlign(0) = cmbAlign_0.Text
         strFontAlign(1) = cmbAlign_1.Text
         ' ToOle packs the colour with red in the low byte. Pure red gives 255 (&H0000FF), and pure

@@ -34,7 +34,8 @@ Friend Module App
 
     ''' <summary>ファイル→新規作成, not saving the calendar before.</summary>
     Sub NewCalendar()
-        Modal.Answer(Sub() Main().mnuNew.PerformClick(), Modal.Reply(DialogResult.No))
+        Dim main As frmMain = App.Main()
+        Modal.Answer(Sub() main.mnuNew.PerformClick(), Modal.Reply(DialogResult.No))
     End Sub
 
     ''' <summary>作成 for the year and month shown; returns the page made (temp.html).</summary>
