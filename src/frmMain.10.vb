@@ -198,6 +198,7 @@ Partial Friend Class frmMain
 		' SelectedIndex is 0-based, so index 0 becomes month 1.
 		intMonthNum = cmb月.SelectedIndex + 1
 		intWeekCount = GetWeek(intYearP, intMonthNum, 1)
+		gw = intWeekCount
 		
 		' 999 is the failure value from GetWeek. The method then returns without writing a file or
 		' showing a message.

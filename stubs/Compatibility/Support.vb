@@ -47,7 +47,9 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             End If
         End Sub
 
+        ''' <summary>VB6 List(index): an index past the last item reads as "".</summary>
         Public Function GetItemString(ByVal list As ListBox, ByVal index As Integer) As String
+            If index >= list.Items.Count Then Return ""
             Return list.GetItemText(list.Items(index))
         End Function
 
