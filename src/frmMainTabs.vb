@@ -482,17 +482,19 @@ ErrorHandler:
 
 #Region " ComboBoxコントロール作成関連 "
 
-    Private Function RowCombos() As ComboBox()
-        Return New ComboBox() {cmbWeekName_0, cmbWeekName_1, cmbWeekName_2, cmbWeekName_3, cmbWeekName_4, _
-            cmbText_0, cmbText_1, cmbText_2, cmbText_3, cmbText_4, _
-            cmbImage_0, cmbImage_1, cmbImage_2, cmbImage_3, cmbImage_4}
+    Private Function WeekCombos() As ComboBox()
+        Return New ComboBox() {cmbWeekName_0, cmbWeekName_1, cmbWeekName_2, cmbWeekName_3, cmbWeekName_4}
+    End Function
+
+    Private Function TextCombos() As ComboBox()
+        Return New ComboBox() {cmbText_0, cmbText_1, cmbText_2, cmbText_3, cmbText_4}
     End Function
 
     ''' <summary>
     ''' 曜日のリストをセットする
     ''' </summary>
     Private Sub SetWeekNameToCmb()
-        For Each cmb As ComboBox In New ComboBox() {cmbWeekName_0, cmbWeekName_1, cmbWeekName_2, cmbWeekName_3, cmbWeekName_4}
+        For Each cmb As ComboBox In WeekCombos()
             cmb.Items.Clear()
             cmb.Items.AddRange(strWeekList)
         Next
@@ -502,7 +504,7 @@ ErrorHandler:
     ''' 日付(1～31)のリストをセットする
     ''' </summary>
     Private Sub SetDaysToCmb()
-        For Each cmb As ComboBox In New ComboBox() {cmbWeekName_0, cmbWeekName_1, cmbWeekName_2, cmbWeekName_3, cmbWeekName_4}
+        For Each cmb As ComboBox In WeekCombos()
             cmb.Items.Clear()
             cmb.Items.Add("(なし)")
             For i As Integer = 1 To 31
@@ -515,7 +517,7 @@ ErrorHandler:
     ''' 行の選択を解除する
     ''' </summary>
     Private Sub ClearCombos()
-        For Each cmb As ComboBox In RowCombos()
+        For Each cmb As ComboBox In WeekCombos().Concat(TextCombos()).Concat({cmbImage_0, cmbImage_1, cmbImage_2, cmbImage_3, cmbImage_4})
             cmb.SelectedIndex = -1
         Next
     End Sub
@@ -542,7 +544,7 @@ ErrorHandler:
                 Dim intFree As Integer = Array.FindIndex(strCategory, Function(c) c = "")
                 If intFree < 0 Then Exit For
                 strCategory(intFree) = strCmbText(i)
-                For Each cmb As ComboBox In New ComboBox() {cmbText_0, cmbText_1, cmbText_2, cmbText_3, cmbText_4}
+                For Each cmb As ComboBox In TextCombos()
                     cmb.Items.Add(strCmbText(i))
                 Next
             End If
