@@ -71,14 +71,11 @@ Module mdlVirgo
         If Not File.Exists(strPath) Then Return ""
         Dim blnIn As Boolean = False
         For Each strLine As String In File.ReadAllLines(strPath, System.Text.Encoding.Default)
-            Dim strT As String = strLine.Trim()
-            If strT.StartsWith("[") And strT.EndsWith("]") Then
-                blnIn = String.Compare(strT.Substring(1, strT.Length - 2).Trim(), strSection, True) = 0
-            ElseIf blnIn And strT.Contains("=") Then
-                Dim intEq As Integer = strT.IndexOf("="c)
-                If String.Compare(strT.Substring(0, intEq).Trim(), strKey, True) = 0 Then
-                    Return strT.Substring(intEq + 1).Trim()
-                End If
+            Dim strName As String = IniSection(strLine)
+            If strName IsNot Nothing Then
+                blnIn = String.Compare(strName, strSection, True) = 0
+            ElseIf blnIn AndAlso String.Compare(IniKey(strLine), strKey, True) = 0 Then
+                Return strLine.Substring(strLine.IndexOf("="c) + 1).Trim()
             End If
         Next
         Return ""
@@ -95,18 +92,16 @@ Module mdlVirgo
         Dim intKey As Integer = -1
         Dim intEnd As Integer = lines.Count
         For i As Integer = 0 To lines.Count - 1
-            Dim strT As String = lines(i).Trim()
-            If strT.StartsWith("[") And strT.EndsWith("]") Then
+            Dim strName As String = IniSection(lines(i))
+            If strName IsNot Nothing Then
                 If intSection >= 0 Then
                     intEnd = i
                     Exit For
                 End If
-                If String.Compare(strT.Substring(1, strT.Length - 2).Trim(), strSection, True) = 0 Then intSection = i
-            ElseIf intSection >= 0 And strT.Contains("=") Then
-                If String.Compare(strT.Substring(0, strT.IndexOf("="c)).Trim(), strKey, True) = 0 Then
-                    intKey = i
-                    Exit For
-                End If
+                If String.Compare(strName, strSection, True) = 0 Then intSection = i
+            ElseIf intSection >= 0 AndAlso String.Compare(IniKey(lines(i)), strKey, True) = 0 Then
+                intKey = i
+                Exit For
             End If
         Next
         If intKey >= 0 Then
@@ -126,6 +121,20 @@ Module mdlVirgo
         ' Written as FileOpen/PrintLine write: the system's encoding, no byte order mark.
         File.WriteAllBytes(strPath, System.Text.Encoding.Default.GetBytes(String.Join(vbCrLf, lines) & vbCrLf))
         Return 1
+    End Function
+
+    ''' <summary>The section a "[section]" line opens, else Nothing.</summary>
+    Private Function IniSection(ByVal strLine As String) As String
+        Dim strT As String = strLine.Trim()
+        If strT.StartsWith("[") And strT.EndsWith("]") Then Return strT.Substring(1, strT.Length - 2).Trim()
+        Return Nothing
+    End Function
+
+    ''' <summary>The key of a "key=value" line, else Nothing.</summary>
+    Private Function IniKey(ByVal strLine As String) As String
+        Dim intEq As Integer = strLine.IndexOf("="c)
+        If intEq < 0 Then Return Nothing
+        Return strLine.Substring(0, intEq).Trim()
     End Function
 
 #End Region

@@ -32,11 +32,14 @@ Friend Module App
         Loop
     End Sub
 
-    ''' <summary>ファイル→新規作成, not saving the calendar before.</summary>
-    Sub NewCalendar()
+    ''' <summary>
+    ''' ファイル→新規作成, answering いいえ to the save-changes question; returns the questions
+    ''' shown (none when the calendar was not changed).
+    ''' </summary>
+    Function NewCalendar() As List(Of String)
         Dim main As frmMain = App.Main()
-        Modal.Answer(Sub() main.mnuNew.PerformClick(), Modal.Reply(DialogResult.No))
-    End Sub
+        Return Modal.Answer(Sub() main.mnuNew.PerformClick(), Modal.Reply(DialogResult.No))
+    End Function
 
     ''' <summary>作成 for the year and month shown; returns the page made (temp.html).</summary>
     Function MakeCalendar(ByVal year As Integer, ByVal month As Integer) As String
@@ -59,8 +62,7 @@ Friend Module App
     ''' to open, one line a call; returns the file it records to.
     ''' </summary>
     Function RecordOpener() As String
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "opener-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(folder)
+        Dim folder As String = Files.NewFolder()
         Dim log As String = Path.Combine(folder, "opened.txt")
         File.WriteAllText(Path.Combine(folder, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$@"" >> '" & log & "'" & vbLf)
         Process.Start("chmod", "+x " & Path.Combine(folder, "xdg-open")).WaitForExit()

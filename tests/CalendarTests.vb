@@ -1,15 +1,8 @@
-Imports System.Text.RegularExpressions
-
 Public Class CalendarTests
 
-    ''' <summary>The days of the made calendar whose cell holds the text.</summary>
+    ''' <summary>The days of December whose cell in the made calendar holds the text.</summary>
     Private Shared Function DaysWith(ByVal page As String, ByVal text As String) As List(Of Integer)
-        Dim days As New List(Of Integer)
-        For Each cell As String In Regex.Split(page, "<td class=""cal""")
-            Dim day As Match = Regex.Match(cell, "valign=top>(?:<font color=""red"">)?(\d+)")
-            If day.Success AndAlso cell.Contains(text) Then days.Add(CInt(day.Groups(1).Value))
-        Next
-        Return days
+        Return Enumerable.Range(1, 31).Where(Function(day) Settings.Cell(page, day).Contains(text)).ToList()
     End Function
 
     <Test>

@@ -46,7 +46,7 @@ Public Class FileTests
         Assert.AreEqual("15", GetIniFile(path, "Special", "0"), "特定日 keeps its days apart")
         Assert.AreEqual("粗大ごみ", GetIniFile(path, "Category", "30"))
         Assert.AreEqual("", GetIniFile(path, "Date", "Year"), "the year and month are kept only with the file option")
-        Assert.IsEmpty(Files.NewCalendarQuestions(), "a saved calendar is not asked about")
+        Assert.IsEmpty(App.NewCalendar(), "a saved calendar is not asked about")
 
         Assert.AreEqual("", strCmbText(0), "新規作成 clears the rows")
         Assert.AreEqual("分別ゴミの日カレンダー作成 EX [新規]", main.Text)
@@ -69,7 +69,7 @@ Public Class FileTests
         main.ToolStripButton12.PerformClick()
         Assert.AreEqual("15", main.cmbWeekName_0.Text)
         Assert.AreEqual("粗大ごみ", main.cmbText_0.Text)
-        Assert.IsEmpty(Files.NewCalendarQuestions(), "opening a file is not an edit")
+        Assert.IsEmpty(App.NewCalendar(), "opening a file is not an edit")
     End Sub
 
     <Test>
@@ -87,7 +87,7 @@ Public Class FileTests
         Assert.AreEqual("金", GetIniFile(path, "WeekName", "2"))
         Assert.AreEqual("ペットボトル", GetIniFile(path, "Category", "2"))
         Assert.AreEqual("燃やせるごみ", GetIniFile(path, "Category", "0"))
-        Assert.IsEmpty(Files.NewCalendarQuestions(), "a saved calendar is not asked about")
+        Assert.IsEmpty(App.NewCalendar(), "a saved calendar is not asked about")
     End Sub
 
     <Test>
@@ -105,7 +105,7 @@ Public Class FileTests
         StringAssert.Contains("変更を保存しますか", question)
         Assert.AreEqual("燃やせるごみ", strCmbText(0), "キャンセル keeps the rows")
         Assert.AreEqual("燃やせるごみ", main.cmbText_0.Text)
-        Assert.AreEqual(1, Files.NewCalendarQuestions().Count, "still changed")
+        Assert.AreEqual(1, App.NewCalendar().Count, "still changed")
     End Sub
 
     <Test>
@@ -356,13 +356,5 @@ Friend Module Files
     Sub Click(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
     End Sub
-
-    ''' <summary>
-    ''' ファイル→新規作成, answering いいえ to the save-changes question; returns the questions
-    ''' shown (none when the calendar was not changed).
-    ''' </summary>
-    Function NewCalendarQuestions() As List(Of String)
-        Return Modal.Answer(Sub() App.Main().mnuNew.PerformClick(), Modal.Reply(DialogResult.No))
-    End Function
 
 End Module

@@ -66,7 +66,7 @@ Public Class MemoTests
         Assert.AreEqual(1, seen.Count)
         Assert.AreEqual("", strMemoFile)
         Assert.IsFalse(main.mnuCancelR.Enabled)
-        Assert.AreEqual(1, Files.NewCalendarQuestions().Count, "the changed row is still asked about")
+        Assert.AreEqual(1, App.NewCalendar().Count, "the changed row is still asked about")
     End Sub
 
     <Test>
@@ -161,7 +161,7 @@ Public Class MemoTests
         Assert.AreEqual("メモファイル : 新しいメモ.mmo", main.StatusBar1.Items(0).Text)
         Assert.IsTrue(main.mnuCancelR.Enabled)
         StringAssert.StartsWith("メモ:" & vbCrLf & "燃やせるごみは朝8時まで" & vbCrLf, strMemo)
-        Assert.AreEqual(1, Files.NewCalendarQuestions().Count, "a memo linked is a change to the calendar")
+        Assert.AreEqual(1, App.NewCalendar().Count, "a memo linked is a change to the calendar")
     End Sub
 
     <Test>

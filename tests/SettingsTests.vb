@@ -252,10 +252,8 @@ Friend Module Settings
 
     ''' <summary>Shows a panel (closing any notice it raises) and sets its first row.</summary>
     Sub Rule(ByVal panel As ToolStripButton, ByVal day As String, ByVal category As String)
-        Dim main As frmMain = App.Main()
         Modal.Answer(Sub() panel.PerformClick())
-        main.cmbWeekName_0.Text = day
-        main.cmbText_0.Text = category
+        Files.SetRow(0, day, category)
     End Sub
 
     ''' <summary>The calendar cell (its table cell's html) of a day of the month.</summary>
@@ -308,9 +306,7 @@ Friend Module Settings
 
     ''' <summary>A small picture outside the img folder, to be added.</summary>
     Function NewPicture(ByVal name As String) As String
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "pictures-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(folder)
-        Dim file As String = Path.Combine(folder, name)
+        Dim file As String = Path.Combine(Files.NewFolder(), name)
         Using bitmap As New System.Drawing.Bitmap(42, 40)
             bitmap.Save(file, System.Drawing.Imaging.ImageFormat.Png)
         End Using
