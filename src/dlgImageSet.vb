@@ -57,7 +57,7 @@ ErrSetList:
 		
 		svar = MsgBox(List1.Text & " を削除しますか?", MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Question + MsgBoxStyle.YesNo, "アイコンの削除")
 		If svar = MsgBoxResult.No Then
-			Me.Picture1.Image = Image.FromFile(strAppDataPath & "\img\" & List1.Text)
+			Me.Picture1.Image = Image.FromFile(IO.Path.GetFullPath(strAppDataPath & "\img\" & List1.Text))
 			Exit Sub
 		End If
 		
@@ -75,7 +75,7 @@ ErrSetList:
 		Catch objE As Exception
 			MsgBox("エラーが発生しました(dlgImageSet.cmdDelete)" & vbCrLf & "エラー番号: " & Str(Err.Number) & vbCrLf & "内容: " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "エラー情報")
 			txtImageName.Text = List1.Text
-			Me.Picture1.Image = Image.FromFile(strAppDataPath & "\img\" & List1.Text)
+			Me.Picture1.Image = Image.FromFile(IO.Path.GetFullPath(strAppDataPath & "\img\" & List1.Text))
 			Exit Sub
 		End Try
 		
@@ -108,21 +108,21 @@ ErrSetList:
         svar = MsgBox("ファイ名を変更しますか?", MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Question + MsgBoxStyle.YesNo, "ファイル名変更")
         If svar = MsgBoxResult.No Then
             Me.txtImageName.Text = Me.List1.Text
-            Me.Picture1.Image = Image.FromFile(strAppDataPath & "\img\" & List1.Text)
+            Me.Picture1.Image = Image.FromFile(IO.Path.GetFullPath(strAppDataPath & "\img\" & List1.Text))
             Exit Sub
         End If
         If StrConv(Me.txtImageName.Text, VbStrConv.Lowercase) = "gcmnone.gif" Then
             MsgBox("このファイル名は予約されています." & vbCrLf & _
                     "他のファイル名を使用してください.", MsgBoxStyle.Information, "ファイル名変更")
             Me.txtImageName.Text = Me.List1.Text
-            Me.Picture1.Image = Image.FromFile(strAppDataPath & "\img\" & List1.Text)
+            Me.Picture1.Image = Image.FromFile(IO.Path.GetFullPath(strAppDataPath & "\img\" & List1.Text))
             Exit Sub
         End If
 
         If (Dir(strAppDataPath & "\img\" & Me.txtImageName.Text) <> "") Then
             MsgBox("同名のファイルが存在するためファイル名を変更できません.", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "ファイル名変更")
             Me.txtImageName.Text = Me.List1.Text
-            Me.Picture1.Image = Image.FromFile(strAppDataPath & "\img\" & List1.Text)
+            Me.Picture1.Image = Image.FromFile(IO.Path.GetFullPath(strAppDataPath & "\img\" & List1.Text))
             Exit Sub
         End If
 
@@ -143,7 +143,7 @@ ErrSetList:
         Catch objE As Exception
             MsgBox("エラーが発生しました(dlgImageSet.cmdNameChange)" & vbCrLf & "エラー番号: " & Str(Err.Number) & vbCrLf & "内容: " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "エラー情報")
             Me.txtImageName.Text = Me.List1.Text
-            Me.Picture1.Image = Image.FromFile(strAppDataPath & "\img\" & Me.List1.Text)
+            Me.Picture1.Image = Image.FromFile(IO.Path.GetFullPath(strAppDataPath & "\img\" & Me.List1.Text))
 
             Exit Sub
         End Try
@@ -213,7 +213,7 @@ ErrSetList:
 		' List1.Text is empty when nothing is selected, for example after the list is cleared, so
 		' nothing is loaded then.
 		If List1.Text <> "" Then
-			Me.Picture1.Image = Image.FromFile(strAppDataPath & "\img\" & List1.Text)
+			Me.Picture1.Image = Image.FromFile(IO.Path.GetFullPath(strAppDataPath & "\img\" & List1.Text))
 			Me.txtImageName.Text = List1.Text
 			cmdDelete.Enabled = True
 			cmdNameChange.Enabled = True

@@ -1,8 +1,9 @@
 Option Strict Off
 Option Explicit On
 ''' <summary>
-''' Opened by dlgReReg's ワンタイム試用 button. OK is the only place that sets blnOneTime, and
-''' nothing here touches the registry or the trial date, so the trial ends again at the next start.
+''' Opened by dlgReReg's ワンタイム試用 button. OK is the only place that sets blnOneTime; it
+''' records under the trial's registry key that the one-time trial was taken, and once that is
+''' recorded the dialog refuses and closes, so the trial is granted for one start only.
 ''' </summary>
 Friend Class dlgOneTime
     Inherits System.Windows.Forms.Form
@@ -16,7 +17,15 @@ Friend Class dlgOneTime
         blnOneTime = False
     End Sub
 
+    Private Sub dlgOneTime_Shown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Shown
+        If GetReg(-2147483647, "Software\MQ SolmeLor\Gomical", "OneTime") <> "" Then
+            MsgBox("ワンタイム試用はすでに使用されています." & vbCrLf & "ライセンスキーを入力してください.", MsgBoxStyle.Information, "ワンタイム試用")
+            Me.Close()
+        End If
+    End Sub
+
     Private Sub OKButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OKButton.Click
+        SetReg(-2147483647, "Software\MQ SolmeLor\Gomical", "OneTime", "1")
         blnOneTime = True
         Me.Close()
     End Sub

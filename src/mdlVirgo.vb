@@ -83,9 +83,11 @@ Module mdlVirgo
 
     ''' <summary>
     ''' Writes key=value in [section], keeping every other line; the section or key is added
-    ''' where missing. Returns 1.
+    ''' where missing. Returns 1, or 0 with nothing written when there is no path (a quit before
+    ''' the settings folder is known).
     ''' </summary>
     Public Function SetIniFile(ByVal strPath As String, ByVal strSection As String, ByVal strKey As String, ByVal strValue As String) As Integer
+        If String.IsNullOrEmpty(strPath) Then Return 0
         Dim lines As New List(Of String)
         If File.Exists(strPath) Then lines.AddRange(File.ReadAllLines(strPath, System.Text.Encoding.Default))
         Dim intSection As Integer = -1

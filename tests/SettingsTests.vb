@@ -314,15 +314,14 @@ Friend Module Settings
     End Function
 
     ''' <summary>
-    ''' Selects an icon in dlgImageSet's list. Under Mono the preview (Image.FromFile with a
-    ''' backslash path) fails with error 7: the message box that reports it is closed, and the name
-    ''' box and buttons, which the handler sets only after the preview, are set here as it would.
+    ''' Selects an icon in dlgImageSet's list: the handler shows it with no message box and fills
+    ''' the name box and enables 画像の削除 and the rename button.
     ''' </summary>
     Sub SelectIcon(ByVal d As dlgImageSet, ByVal name As String)
-        Within(Sub() d.List1.SelectedIndex = d.List1.Items.IndexOf(name))
-        d.txtImageName.Text = name
-        d.cmdDelete.Enabled = True
-        d.cmdNameChange.Enabled = True
+        CollectionAssert.IsEmpty(Within(Sub() d.List1.SelectedIndex = d.List1.Items.IndexOf(name)))
+        Assert.IsNotNull(d.Picture1.Image, "the icon is shown")
+        Assert.AreEqual(name, d.txtImageName.Text)
+        Assert.IsTrue(d.cmdDelete.Enabled And d.cmdNameChange.Enabled)
     End Sub
 
 End Module

@@ -51,8 +51,10 @@ Public Class StartTests
     End Sub
 
     <Test>
-    Public Sub OneTimeTrialIsGrantedOnlyOnOK()
+    Public Sub OneTimeTrialIsGrantedOnlyOnOKAndOnlyOnce()
         Dim afterCancel As Boolean = True
+        Dim messages As New List(Of String)
+        Microsoft.Win32.Registry.CurrentUser.CreateSubKey(KEY).DeleteValue("OneTime", False)
 
         Dim seen As List(Of String) = Modal.Answer(
             Sub() Global.GomicalEx.My.MyProject.Forms.dlgReReg.ShowDialog(),
@@ -68,6 +70,24 @@ Public Class StartTests
         Assert.IsFalse(afterCancel)
         Assert.IsTrue(blnOneTime)
         Assert.IsFalse(Global.GomicalEx.My.MyProject.Forms.dlgReReg.Visible, "dlgReReg closes once the one-time trial is taken")
+
+        Dim again As Boolean = True
+        Dim stillOpen As Boolean = False
+        seen = Modal.Answer(
+            Sub() Global.GomicalEx.My.MyProject.Forms.dlgReReg.ShowDialog(),
+            Sub(f)
+                CType(f, dlgReReg).cmdOneTime.PerformClick()
+                again = blnOneTime
+                stillOpen = f.Visible
+                f.DialogResult = DialogResult.Cancel
+            End Sub,
+            Sub(f)
+            End Sub,
+            Settings.Note(messages))
+
+        StringAssert.Contains("すでに使用されています", messages.Single())
+        Assert.IsFalse(again, "a later request is refused")
+        Assert.IsTrue(stillOpen, "dlgReReg stays open for a key")
     End Sub
 
 End Class
