@@ -73,7 +73,7 @@ Public Class StartTests
 
         Dim again As Boolean = True
         Dim stillOpen As Boolean = False
-        seen = Modal.Answer(
+        Modal.Answer(
             Sub() Global.GomicalEx.My.MyProject.Forms.dlgReReg.ShowDialog(),
             Sub(f)
                 CType(f, dlgReReg).cmdOneTime.PerformClick()
@@ -81,7 +81,7 @@ Public Class StartTests
                 stillOpen = f.Visible
                 f.DialogResult = DialogResult.Cancel
             End Sub,
-            Sub(f)
+            Sub(f) ' dlgOneTime, left as it is while its refusal shows
             End Sub,
             Settings.Note(messages))
 
