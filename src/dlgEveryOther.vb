@@ -33,9 +33,8 @@ Friend Class dlgEveryOther
 	End Sub
 
 	Private Sub OKButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OKButton.Click
-		' The label text is saved as shown, trimmed, so the label must hold the chosen date when
-		' OK is pressed.
-		mdlVirgo.strEveryOther = Trim(Me.lblOmoteDay.Text)
+		' The label text is saved as shown, trimmed; the placeholder (未指定) leaves no date.
+		If Me.lblOmoteDay.Text = "(未指定)" Then mdlVirgo.strEveryOther = "" Else mdlVirgo.strEveryOther = Trim(Me.lblOmoteDay.Text)
 
 		Me.Close()
 

@@ -24,8 +24,8 @@ Partial Friend Class dlgHoliday
         With ListView1
             If .Items.Count = 0 Then Exit Sub
             ' Delete acts only when the focused row is also selected, the same test 登録 uses for
-            ' overwrite.
-            If Not .FocusedItem.Selected Then Exit Sub
+            ' overwrite. No row may have been focused yet.
+            If .FocusedItem Is Nothing OrElse Not .FocusedItem.Selected Then Exit Sub
 
             ' DefaultButton2 makes No the default, so pressing Enter does not delete.
             ans = MsgBox("「" & .FocusedItem.SubItems(1).Text & "」を削除してよろしいですか?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "削除確認")
@@ -56,7 +56,7 @@ local_err:
         ClearBoxes()
         cmd削除.Enabled = False
         cmd新規.Enabled = False
-        If ListView1.Items.Count = 0 Then Exit Sub
+        If ListView1.Items.Count = 0 OrElse ListView1.FocusedItem Is Nothing Then Exit Sub
         ' Deselecting makes the next 登録 append a row rather than overwrite the focused one.
         ListView1.FocusedItem.Selected = False
     End Sub
@@ -94,7 +94,8 @@ local_err:
             If IsDate(lblDate.Text) And txtName.Text <> "" Then
                 With ListView1
                     If .Items.Count <> 0 Then
-                        If .FocusedItem.Selected Then
+                        ' With no row focused yet, the new holiday is appended.
+                        If .FocusedItem IsNot Nothing AndAlso .FocusedItem.Selected Then
                             ans = MsgBox("「" & .FocusedItem.SubItems(1).Text & "」を上書きしますか?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "上書き確認")
                             If ans = MsgBoxResult.Yes Then
                                 ' Dates are stored as "yyyy/MM/dd", so a one-digit month or day
@@ -158,10 +159,10 @@ local_err:
                     ' Entries with an empty name are not listed, so OK drops them from argHoliday.
                     If argHoliday(ii).strHName <> "" Then
                         Call .Items.Add(VB6.Format(argHoliday(ii).dtHDate, "yyyy/MM/dd"))
-                        If .Items.Item(ii).SubItems.Count > 1 Then
-                            .Items.Item(ii).SubItems(1).Text = argHoliday(ii).strHName
+                        If .Items.Item(.Items.Count - 1).SubItems.Count > 1 Then
+                            .Items.Item(.Items.Count - 1).SubItems(1).Text = argHoliday(ii).strHName
                         Else
-                            Call .Items.Item(ii).SubItems.Insert(1, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, argHoliday(ii).strHName))
+                            Call .Items.Item(.Items.Count - 1).SubItems.Insert(1, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, argHoliday(ii).strHName))
                         End If
                     End If
                 Next

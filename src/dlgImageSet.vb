@@ -28,7 +28,8 @@ Friend Class dlgImageSet
 		End While
 		
 		' Repopulating clears the selection, so the preview, name box and buttons are reset to
-		' match.
+		' match. The preview is disposed, which releases its file.
+		If Picture1.Image Is Nothing = False Then Picture1.Image.Dispose()
 		Picture1.Image = Nothing
 		txtImageName.Text = ""
 		cmdDelete.Enabled = False
@@ -189,6 +190,11 @@ ErrSetList:
                 End If
             End If
 
+            ' The preview may show the file to be replaced, and Image.FromFile holds its file open
+            ' until the image is disposed, so the preview is released before the copy.
+            If Me.Picture1.Image Is Nothing = False Then Me.Picture1.Image.Dispose()
+            Me.Picture1.Image = Nothing
+
             ' With the folder name above, picking C:\pics\a.png copies it to
             ' strAppDataPath\img\a.png, replacing any file with that name once the user agreed.
             FileCopy(strFile, strAppDataPath & "\img\" & Dir(strFile))
@@ -224,7 +230,8 @@ ErrSetList:
 List1_SelectedIndexChangedError: 
 		' Resume Next goes on at the line after the failing load, so the name box and buttons are
 		' still set for the selected file.
-		If Err.Number = 481 Then '画像ファイルを選択したらこのエラー
+		' Image.FromFile raises OutOfMemoryException (7) for a file that is not a usable image.
+		If Err.Number = 481 Or Err.Number = 7 Then '画像ファイルを選択したらこのエラー
 			
 			Select Case StrConv(Microsoft.VisualBasic.Strings.Right(List1.Text, 4), VbStrConv.Lowercase)
 				Case ".png"

@@ -137,6 +137,9 @@ Er:
 		Dim ex As Exception
 
 		Try
+			' Edits to the memo shown are saved first, as for a new memo.
+			If blnChanged AndAlso CheckChanged() = vbCancel Then Exit Sub
+
             With OpenFileDialog1
 
                 .FileName = ""
@@ -215,7 +218,8 @@ Er:
 		'Error:			なし
 		'-----------------------------------------------------------------------------------------------------------------------
 
-		WriteMemo()
+		' CheckChanged asks for a name first when the memo has none.
+		CheckChanged()
     End Sub
 
     Private Sub OKButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OKButton.Click
@@ -291,14 +295,15 @@ Er:
         '-----------------------------------------------------------------------------------------------------------------------
 
         Dim handle As Short
-        ' Errors are shown in this routine and not raised to the caller, so CheckChanged still
-        ' returns Yes after a failed write.
+        ' Errors are shown in this routine and not raised to the caller. blnChanged stays set
+        ' after a failed write, and CheckChanged reads it.
         On Error GoTo Er
 
         handle = FreeFile()
         FileOpen(handle, strTempMemoFile, OpenMode.Output)
 
-        PrintLine(handle, txtMemo.Text)
+        ' Print adds no line break of its own, so a save and a read add no blank line.
+        Print(handle, txtMemo.Text)
 
         FileClose(handle)
 
@@ -311,6 +316,7 @@ Er:
         Me.Text = "メモ欄の編集 [" & Dir$(strTempMemoFile, FileAttribute.Normal) & "]"
         Exit Sub
 Er:
+		FileClose(handle)
 		MsgBox("ご迷惑をおかけしています.(dlgMemo.WriteMemo)" & vbCrLf & "想定外の事象が発生しました。" & vbCrLf & _
 				"番号: " & Str(Err.Number) & vbCrLf & _
 				"内容: " & Err.Description, MsgBoxStyle.Critical Or MsgBoxStyle.MsgBoxSetForeground, "エラー情報")
@@ -343,8 +349,8 @@ Er:
 
 			txtMemo.Text = ""
 			filecnt = CShort(FreeFile())
-			' FreeFile hands out an unused file number. FileClose below releases it, but only on
-			' the normal path.
+			' FreeFile hands out an unused file number. FileClose below releases it, and Er does on
+			' an error.
 			FileOpen(filecnt, strTempMemoFile, OpenMode.Input)
 			Do Until EOF(filecnt)
 
@@ -376,8 +382,10 @@ Er:
 		Exit Sub
 
 ' Error 53 is the Visual Basic runtime's file-not-found code, and any other error gets the generic
-' message. Both paths fall back to the new-memo template and title.
+' message. Both paths fall back to the new-memo template and title, and to no file name, so
+' the unread file is not written over.
 Er:
+		FileClose(filecnt)
 		'Change 14-July-1997
 		If Err.Number = 53 Then
 			MsgBox("ファイルが見つかりませんでした." & vbCrLf & strTempMemoFile, MsgBoxStyle.Critical Or MsgBoxStyle.MsgBoxSetForeground, "メモの編集")
@@ -386,6 +394,7 @@ Er:
         End If
 		txtMemo.Text = "メモ:" & vbCrLf
 		Me.Text = "メモ欄の編集 [新規]"
+		strTempMemoFile = ""
 		Err.Clear()
 		Exit Sub
     End Sub
@@ -427,6 +436,7 @@ Er:
     'Argument:	なし
     'Called From:	OKButton.Click	; system
     '				mnuNewMemo.Click; system
+    '				mnuOpnMemo.Click; mnuSaveMemo.Click; system
     '----------------------------------------------------------------------------------------------------------------------
     '#Change 16-July-1997
     'ゴミカレンダーに保存しないときのメモファイル保存問題を解決
@@ -467,5 +477,7 @@ Er:
             
         End If
 
+		' A failed write leaves the memo changed: the caller stops, so the edits are kept.
+		If blnChanged Then CheckChanged = MsgBoxResult.Cancel
 	End Function
 End Class

@@ -94,7 +94,8 @@ ErrorHandler:
 		End If
 		
 		Call ClearBoxes()
-		blnNewItem = True
+		' Only a selection to clear raises the event that the flag swallows.
+		blnNewItem = (List1.SelectedIndex <> -1)
 		cmd削除.Enabled = False
 		List1.SelectedIndex = -1
 		txtCategory.Focus()

@@ -83,7 +83,8 @@ ErrorHandler:
 
     ''' <summary>
     ''' Returns 6 to let the caller go on, or vbCancel to stop it. 6 is returned when nothing
-    ''' changed, when the user answers No, and after a save.
+    ''' changed, when the user answers No, and after a save; vbCancel also when the user answers
+    ''' Yes but gives no file name.
     ''' </summary>
     Private Function CheckChanged() As Short
         Dim intAns As Short
@@ -107,6 +108,8 @@ ErrorHandler:
                             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                                 strGcmFile = SaveFileDialog1.FileName
                                 WriteGcmFile()
+                            Else
+                                CheckChanged = vbCancel
                             End If
                         End With
                     Else

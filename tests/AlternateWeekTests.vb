@@ -46,6 +46,8 @@ Public Class AlternateWeekTests
     Public Sub WithoutABaseDateThePanelSaysSoAndNeitherHalfIsPlaced()
         Dim main As frmMain = App.Main()
         strEveryOther = ""
+        Settings.Dialog(Of dlgEveryOther)(main.mnuEveryOther, Sub(d) Settings.Press(d.OKButton))
+        Assert.AreEqual("", strEveryOther, "OK on (未指定) keeps no date")
         App.NewCalendar()
         Dim messages As New List(Of String)
         Modal.Answer(Sub() main.ToolStripButton11.PerformClick(), Settings.Note(messages))

@@ -140,6 +140,18 @@ Public Class FileTests
     End Sub
 
     <Test>
+    Public Sub NewAnsweredYesButGivenNoNameKeepsTheCalendar()
+        Files.SetRow(0, "月", "燃やせるごみ")
+
+        Dim seen As List(Of String) = Modal.Answer(Sub() main.mnuNew.PerformClick(),
+                                                   Modal.Reply(DialogResult.Yes), Modal.Reply(DialogResult.Cancel))
+
+        Assert.AreEqual(2, seen.Count, "the question, then the save dialog")
+        Assert.AreEqual("燃やせるごみ", strCmbText(0), "nothing saved, so nothing cleared")
+        Assert.AreEqual(1, App.NewCalendar().Count, "still changed")
+    End Sub
+
+    <Test>
     Public Sub NewShowsTheFirstPanel()
         main.mnuTokutei.PerformClick()
         Assert.IsTrue(main.mnuTokutei.Checked)

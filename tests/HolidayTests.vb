@@ -97,6 +97,40 @@ Public Class HolidayTests
     End Sub
 
     <Test>
+    Public Sub AnEntryWithNoNameIsNotListedAndTheOthersKeepTheirNames()
+        argHoliday = {New HolidayData With {.dtHDate = #1/1/2027#, .strHName = ""},
+                      New HolidayData With {.dtHDate = #1/11/2027#, .strHName = "成人の日"},
+                      New HolidayData With {.dtHDate = #2/11/2027#, .strHName = "建国記念の日"}}
+        intHolidayLines = 3
+        Dim rows As New List(Of String)
+        Settings.Dialog(Of dlgHoliday)(App.Main().mnuHoliday,
+                                       Sub(d)
+                                           rows.AddRange(d.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text & " " & i.SubItems(1).Text))
+                                           d.CancelButton_Renamed.PerformClick()
+                                       End Sub)
+
+        CollectionAssert.AreEqual({"2027/01/11 成人の日", "2027/02/11 建国記念の日"}, rows)
+    End Sub
+
+    <Test>
+    Public Sub HolidaysRegisteredOneAfterAnotherIntoAnEmptyListAreAllKept()
+        intHolidayLines = 0
+        Settings.Dialog(Of dlgHoliday)(App.Main().mnuHoliday,
+                                       Sub(d)
+                                           For Each name As String In {"一の日", "二の日", "三の日"}
+                                               Settings.Press(d.cmdDate, Settings.Pick(#12/1/2026#.AddDays(d.ListView1.Items.Count)))
+                                               d.txtName.Text = name
+                                               Settings.Press(d.cmd登録)
+                                               If name = "二の日" Then Settings.Press(d.cmd新規)
+                                           Next
+                                           Settings.Press(d.OKButton)
+                                       End Sub)
+
+        Assert.AreEqual(3, intHolidayLines)
+        CollectionAssert.AreEqual({"一の日", "二の日", "三の日"}, argHoliday.Select(Function(h) h.strHName))
+    End Sub
+
+    <Test>
     Public Sub DataUpdateOpensTheHolidayDataPage()
         Dim main As frmMain = App.Main()
         Dim log As String = App.RecordOpener()

@@ -245,6 +245,82 @@ Public Class MemoTests
         Assert.AreEqual(memoPath, strMemoFile, "the link stays until OK")
     End Sub
 
+    <Test>
+    Public Sub SaveAsksANewMemoForANameAndOpeningAnotherSavesTheEditsFirst()
+        Dim newMemo As String = Path.Combine(folder, "名前なし.mmo")
+        Dim other As String = Path.Combine(folder, "other.mmo")
+        File.WriteAllText(other, "メモ:" & vbCrLf & "びんは水曜日" & vbCrLf)
+        Dim titleSaved As String = "", opened As String = ""
+
+        Dim seen As List(Of String) = Modal.Answer(
+            Sub() main.mnuMemo.PerformClick(),
+            Sub(f)
+                Dim d As dlgMemo = CType(f, dlgMemo)
+                d.txtMemo.Text = "メモ:" & vbCrLf & "缶は金曜日" & vbCrLf
+                Later(d, Sub()
+                             d.mnuSaveMemo.PerformClick()
+                             titleSaved = d.Text
+                             d.txtMemo.Text &= "ペットボトルは木曜日" & vbCrLf
+                             d.mnuOpnMemo.PerformClick()
+                             opened = d.txtMemo.Text
+                             d.CancelButton_Renamed.PerformClick()
+                         End Sub)
+            End Sub,
+            Modal.FileName(newMemo),
+            Modal.FileName(other))
+
+        Assert.AreEqual(3, seen.Count, "the memo, the save dialog and the open dialog")
+        Assert.AreEqual("メモ欄の編集 [名前なし.mmo]", titleSaved)
+        StringAssert.StartsWith("メモ:" & vbCrLf & "缶は金曜日" & vbCrLf & "ペットボトルは木曜日" & vbCrLf, File.ReadAllText(newMemo))
+        Assert.AreEqual("メモ:" & vbCrLf & "びんは水曜日" & vbCrLf, opened)
+    End Sub
+
+    <Test>
+    Public Sub AMemoFileThatCannotBeWrittenOrReadLosesNothing()
+        Dim other As String = Path.Combine(folder, "other.mmo")
+        File.WriteAllText(other, "メモ:" & vbCrLf & "びんは水曜日" & vbCrLf)
+        Files.RelateMemo(memoPath)
+        Dim messages As New List(Of String)
+        Dim openAfterFailedWrite As Boolean
+
+        Modal.Answer(Sub() main.mnuMemo.PerformClick(),
+                     Sub(f)
+                         Dim d As dlgMemo = CType(f, dlgMemo)
+                         Later(d, Sub()
+                                      d.txtMemo.Text &= "缶は金曜日"
+                                      Directory.Move(folder, folder & "-moved")
+                                      d.OKButton.PerformClick()
+                                      Directory.Move(folder & "-moved", folder)
+                                      openAfterFailedWrite = d.Visible
+                                      d.CancelButton_Renamed.PerformClick()
+                                  End Sub)
+                     End Sub,
+                     Settings.Note(messages))
+
+        StringAssert.Contains("dlgMemo.WriteMemo", messages(0))
+        Assert.IsTrue(openAfterFailedWrite, "the edits stay in the dialog")
+
+        Dim seen As List(Of String) = Modal.Answer(
+            Sub() main.mnuMemo.PerformClick(),
+            Sub(f)
+                Dim d As dlgMemo = CType(f, dlgMemo)
+                Later(d, Sub()
+                             Using lock As New FileStream(other, FileMode.Open, FileAccess.Read, FileShare.None)
+                                 d.mnuOpnMemo.PerformClick()
+                             End Using
+                             d.OKButton.PerformClick()
+                             d.CancelButton_Renamed.PerformClick()
+                         End Sub)
+            End Sub,
+            Modal.FileName(other),
+            Settings.Note(messages))
+
+        StringAssert.Contains("dlgMemo.Readmemo", messages(1))
+        Assert.AreEqual(4, seen.Count, "the memo, the open dialog, the error, then a name asked for on OK")
+        Assert.AreEqual("メモ:" & vbCrLf & "びんは水曜日" & vbCrLf, File.ReadAllText(other))
+        Assert.AreEqual(MEMO, File.ReadAllText(memoPath))
+    End Sub
+
     ''' <summary>設定→デザイン: メモ欄を出力する on or off, then OK.</summary>
     Private Sub SetMemoOutput(ByVal output As Boolean)
         Modal.Answer(Sub() main.mnuDesign.PerformClick(),

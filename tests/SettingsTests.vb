@@ -94,7 +94,51 @@ Public Class SettingsTests
         Assert.IsFalse(registerAt41, "a 41st entry has no slot in strCategory")
     End Sub
 
+    <Test>
+    Public Sub AnItemChosenAfterNewIsShownEvenWhenNewFoundNoneChosen()
+        Dim main As frmMain = App.Main()
+        Dim expected As String = Nothing, shown As String = Nothing
+        Dim deletable As Boolean
+        Settings.Dialog(Of dlgSet)(main.mnuCategory,
+                                   Sub(d)
+                                       d.List1.SelectedIndex = 2
+                                       d.cmd新規.PerformClick()
+                                       d.cmd新規.PerformClick()
+                                       d.List1.SelectedIndex = 1
+                                       expected = CStr(d.List1.Items(1))
+                                       shown = d.txtCategory.Text
+                                       deletable = d.cmd削除.Enabled
+                                       d.CancelButton_Renamed.PerformClick()
+                                   End Sub)
+
+        Assert.AreEqual(expected, shown)
+        Assert.IsTrue(deletable)
+    End Sub
+
     '--- アイコンの設定 (dlgImageSet) ---
+
+    <Test>
+    Public Sub AFileThatIsNotAPictureIsSaidSoAndCanStillBeDeleted()
+        Dim main As frmMain = App.Main()
+        Dim broken As String = Path.Combine(App.DataFolder(), "img", "hb-broken.gif")
+        File.WriteAllText(broken, "not a picture")
+        Dim messages As New List(Of String)
+        Dim named As String = Nothing
+        Try
+            Settings.Dialog(Of dlgImageSet)(main.mnuImage,
+                                            Sub(d)
+                                                Settings.Within(Sub() d.List1.SelectedIndex = d.List1.Items.IndexOf("hb-broken.gif"), Settings.Note(messages))
+                                                named = d.txtImageName.Text
+                                                Settings.Press(d.cmdDelete, Modal.Reply(DialogResult.Yes))
+                                            End Sub)
+
+            CollectionAssert.AreEqual({"画像ファイルではないか、もしくは壊れています."}, messages)
+            Assert.AreEqual("hb-broken.gif", named)
+            Assert.IsFalse(File.Exists(broken), "画像の削除 is enabled")
+        Finally
+            File.Delete(broken)
+        End Try
+    End Sub
 
     <Test>
     Public Sub IconsAreAddedRenamedAndDeletedInTheImgFolderAndTheRowLists()
