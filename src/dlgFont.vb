@@ -19,7 +19,7 @@ Friend Class dlgFont
 '#################################################################
 
     Private Sub SetList()
-        Dim fontList As FontFamily
+        Dim family As FontFamily
         Dim fontColl As System.Drawing.Text.InstalledFontCollection
         Dim fontfs() As FontFamily
         Dim i As Integer
@@ -33,13 +33,13 @@ Friend Class dlgFont
             fontfs = fontColl.Families()
 
             i = 0
-            For Each fontList In fontfs
+            For Each family In fontfs
                 ' Only families with a regular style are listed, because the preview builds a
                 ' plain (non-bold, non-italic) font and other families could fail there.
-                If fontList.IsStyleAvailable(FontStyle.Regular) Then
-                    List1.Items.Add(fontList.Name)
+                If family.IsStyleAvailable(FontStyle.Regular) Then
+                    List1.Items.Add(family.Name)
                 End If
-            Next fontList
+            Next family
         Catch ex As Exception
             MsgBox("エラーが発生しました(font.SetList)" & vbCrLf & _
                     "エラー番号: " & Str(Err.Number) & vbCrLf & _

@@ -20,8 +20,8 @@ Partial Friend Class frmMain
 		
 		Dim intMonthNum As Integer
 		
-		Dim dtNSDate As Date
-		Dim intHLoop, intMLoop, strNName As Short
+		Dim dtHolidayDate As Date
+		Dim intHLoop, intMLoop, intNLoop As Short
 
 		Dim intLineCounter As Short
 		
@@ -35,15 +35,15 @@ Partial Friend Class frmMain
         Dim strNameArr(42) As String
 		Dim strPicArr(42) As String
 		
-		Dim strTitleHomei As String
+		Dim strMemoHeightStyle As String
 		
 		
 		
-		Dim strInspection As String
+		Dim strTableWidthStyle As String
 		Dim strTitlePosition(1) As String
-		Dim strFontName(6), strTitleFontTitle As String
-		Dim strFontSize(6), strTitleFontSize As String
-		Dim strFontStyle(6), strTitleFontStyle As String
+		Dim strFontName(6), strMemoFontName As String
+		Dim strFontSize(6), strMemoFontSize As String
+		Dim strFontStyle(6), strMemoFontStyle As String
 		
 		Dim strWeekName, strWeekPic As String
 		
@@ -79,19 +79,19 @@ Partial Friend Class frmMain
 		Select Case mdlVirgo.strMFontSize
 			
 			Case "1"
-				strTitleFontSize = "xx-small "
+				strMemoFontSize = "xx-small "
 			Case "2"
-				strTitleFontSize = "x-small "
+				strMemoFontSize = "x-small "
 			Case "3"
-				strTitleFontSize = "small "
+				strMemoFontSize = "small "
 			Case "4"
-				strTitleFontSize = "medium "
+				strMemoFontSize = "medium "
 			Case "5"
-				strTitleFontSize = "large "
+				strMemoFontSize = "large "
 			Case "6"
-				strTitleFontSize = "x-large "
+				strMemoFontSize = "x-large "
 			Case "7"
-                strTitleFontSize = "xx-large "
+                strMemoFontSize = "xx-large "
 		End Select
 		
 		For i = 0 To 6
@@ -143,32 +143,32 @@ Partial Friend Class frmMain
 		Select Case mdlVirgo.strMFontName
 			
 			Case "[Generic(ゴシック体)]"
-				strTitleFontTitle = "sans-serif"
+				strMemoFontName = "sans-serif"
 			Case "[Generic(明朝体)]"
-				strTitleFontTitle = "serif"
+				strMemoFontName = "serif"
 			Case "[Generic(等幅フォント)]"
-				strTitleFontTitle = "monospace"
+				strMemoFontName = "monospace"
 			Case Else
-				strTitleFontTitle = """" & mdlVirgo.strMFontName & """"
+				strMemoFontName = """" & mdlVirgo.strMFontName & """"
 		End Select
 		
 		Select Case mdlVirgo.strMFontStyle
 			
 			Case "通常"
-				strTitleFontStyle = "normal normal normal "
+				strMemoFontStyle = "normal normal normal "
 			Case "太字"
-				strTitleFontStyle = "normal normal bold "
+				strMemoFontStyle = "normal normal bold "
 			Case "斜体"
-				strTitleFontStyle = "italic normal normal "
+				strMemoFontStyle = "italic normal normal "
 			Case "両方"
-				strTitleFontStyle = "italic normal bold "
+				strMemoFontStyle = "italic normal bold "
 		End Select
 		
 		' 1 selects a fixed width in millimetres; any other value fills the page width.
 		If mdlVirgo.bytTableWidth = 1 Then
-			strInspection = mdlVirgo.strTableWidth & "mm"
+			strTableWidthStyle = mdlVirgo.strTableWidth & "mm"
 		Else
-			strInspection = "100%"
+			strTableWidthStyle = "100%"
 		End If
 		
 		If mdlVirgo.bytCellHeight = 1 Then
@@ -186,9 +186,9 @@ Partial Friend Class frmMain
 		End If
 		If mdlVirgo.bytMemoHeight = 1 Then
 			' With a fixed memo height, overflow:hidden clips any memo text that does not fit.
-			strTitleHomei = "height:" & mdlVirgo.strMemoHeight & "mm; overflow:hidden; "
+			strMemoHeightStyle = "height:" & mdlVirgo.strMemoHeight & "mm; overflow:hidden; "
 		Else
-			strTitleHomei = ""
+			strMemoHeightStyle = ""
 		End If
 			
 		' Implicit conversion under Option Strict Off. Non-numeric text raises an error that
@@ -241,11 +241,11 @@ Partial Friend Class frmMain
 			
 			For intHLoop = 0 To (mdlVirgo.intHolidayLines - 1)
 				
-				dtNSDate = mdlVirgo.argHoliday(intHLoop).dtHDate
+				dtHolidayDate = mdlVirgo.argHoliday(intHLoop).dtHDate
 				
                 ' The "yyyy/m/d" string is converted to a Date for the comparison. If two holiday
                 ' rows share a date, the later row's text wins.
-                If (dtNSDate = (CStr(intYearP) & "/" & CStr(intMonthNum) & "/" & CStr(intFirstDate))) Then
+                If (dtHolidayDate = (CStr(intYearP) & "/" & CStr(intMonthNum) & "/" & CStr(intFirstDate))) Then
 					
 					Select Case mdlVirgo.bytHolidayLetter
 						
@@ -286,7 +286,7 @@ Partial Friend Class frmMain
 						' Example: intWeekCount 3, cell 10 gives day 7.
 						datNowTime = CStr(intYearP) & "/" & CStr(intMonthNum) & "/" & CStr((intMPlace - intWeekCount))
 						
-						For strNName = 0 To (mdlVirgo.intNoneLines - 1)
+						For intNLoop = 0 To (mdlVirgo.intNoneLines - 1)
 							
 							' The suspension range includes both its start and end dates. The
 							' first matching row that covers "[すべて]" or this category ends the
@@ -294,16 +294,16 @@ Partial Friend Class frmMain
 							' another category, or a row that does not cover the date, sets the
 							' normal label and image. Later rows can overwrite those, but only
 							' until a match stops the scan.
-							If ((datNowTime >= mdlVirgo.argNone(strNName).dtNStartDate) And (datNowTime <= mdlVirgo.argNone(strNName).dtNEndDate)) Then
+							If ((datNowTime >= mdlVirgo.argNone(intNLoop).dtNStartDate) And (datNowTime <= mdlVirgo.argNone(intNLoop).dtNEndDate)) Then
 								
-								If mdlVirgo.argNone(strNName).strNCategory = "[すべて]" Then
+								If mdlVirgo.argNone(intNLoop).strNCategory = "[すべて]" Then
 									
 									strPicStringC(intMLoop) = "&nbsp;"
 									strPicString(intMLoop) = "gcmnone.gif"
 									Exit For
 								End If
 								
-								If mdlVirgo.strCmbText(intMLoop) = mdlVirgo.argNone(strNName).strNCategory Then
+								If mdlVirgo.strCmbText(intMLoop) = mdlVirgo.argNone(intNLoop).strNCategory Then
 									
 									strPicStringC(intMLoop) = "&nbsp;"
 									strPicString(intMLoop) = "gcmnone.gif"
@@ -379,18 +379,18 @@ Partial Friend Class frmMain
 							
 							datNowTime = CStr(intYearP) & "/" & CStr(intMonthNum) & "/" & CStr((intMPlace - intWeekCount))
 							
-							For strNName = 0 To (mdlVirgo.intNoneLines - 1)
+							For intNLoop = 0 To (mdlVirgo.intNoneLines - 1)
 								
-								If ((datNowTime >= mdlVirgo.argNone(strNName).dtNStartDate) And (datNowTime <= mdlVirgo.argNone(strNName).dtNEndDate)) Then
+								If ((datNowTime >= mdlVirgo.argNone(intNLoop).dtNStartDate) And (datNowTime <= mdlVirgo.argNone(intNLoop).dtNEndDate)) Then
 									
-									If mdlVirgo.argNone(strNName).strNCategory = "[すべて]" Then
+									If mdlVirgo.argNone(intNLoop).strNCategory = "[すべて]" Then
 										
 										strPicStringC(intMLoop) = "&nbsp;"
 										strPicString(intMLoop) = "gcmnone.gif"
 										Exit For
 									End If
 									
-									If mdlVirgo.strCmbText(intMLoop) = mdlVirgo.argNone(strNName).strNCategory Then
+									If mdlVirgo.strCmbText(intMLoop) = mdlVirgo.argNone(intNLoop).strNCategory Then
 										
 										strPicStringC(intMLoop) = "&nbsp;"
 										strPicString(intMLoop) = "gcmnone.gif"
@@ -460,18 +460,18 @@ Partial Friend Class frmMain
 							
 							datNowTime = CStr(intYearP) & "/" & CStr(intMonthNum) & "/" & CStr((intMPlace - intWeekCount))
 							
-							For strNName = 0 To (mdlVirgo.intNoneLines - 1)
+							For intNLoop = 0 To (mdlVirgo.intNoneLines - 1)
 								
-								If ((datNowTime >= mdlVirgo.argNone(strNName).dtNStartDate) And (datNowTime <= mdlVirgo.argNone(strNName).dtNEndDate)) Then
+								If ((datNowTime >= mdlVirgo.argNone(intNLoop).dtNStartDate) And (datNowTime <= mdlVirgo.argNone(intNLoop).dtNEndDate)) Then
 									
-									If mdlVirgo.argNone(strNName).strNCategory = "[すべて]" Then
+									If mdlVirgo.argNone(intNLoop).strNCategory = "[すべて]" Then
 										
 										strPicStringC(intMLoop) = "&nbsp;"
 										strPicString(intMLoop) = "gcmnone.gif"
 										Exit For
 									End If
 									
-									If mdlVirgo.strCmbText(intMLoop) = mdlVirgo.argNone(strNName).strNCategory Then
+									If mdlVirgo.strCmbText(intMLoop) = mdlVirgo.argNone(intNLoop).strNCategory Then
 										
 										strPicStringC(intMLoop) = "&nbsp;"
 										strPicString(intMLoop) = "gcmnone.gif"
@@ -545,18 +545,18 @@ Partial Friend Class frmMain
 							
 							datNowTime = CStr(intYearP) & "/" & CStr(intMonthNum) & "/" & CStr((intMPlace - intWeekCount))
 							
-							For strNName = 0 To (mdlVirgo.intNoneLines - 1)
+							For intNLoop = 0 To (mdlVirgo.intNoneLines - 1)
 								
-								If ((datNowTime >= mdlVirgo.argNone(strNName).dtNStartDate) And (datNowTime <= mdlVirgo.argNone(strNName).dtNEndDate)) Then
+								If ((datNowTime >= mdlVirgo.argNone(intNLoop).dtNStartDate) And (datNowTime <= mdlVirgo.argNone(intNLoop).dtNEndDate)) Then
 									
-									If mdlVirgo.argNone(strNName).strNCategory = "[すべて]" Then
+									If mdlVirgo.argNone(intNLoop).strNCategory = "[すべて]" Then
 										
 										strPicStringC(intMLoop) = "&nbsp;"
 										strPicString(intMLoop) = "gcmnone.gif"
 										Exit For
 									End If
 									
-									If mdlVirgo.strCmbText(intMLoop) = mdlVirgo.argNone(strNName).strNCategory Then
+									If mdlVirgo.strCmbText(intMLoop) = mdlVirgo.argNone(intNLoop).strNCategory Then
 										
 										strPicStringC(intMLoop) = "&nbsp;"
 										strPicString(intMLoop) = "gcmnone.gif"
@@ -626,18 +626,18 @@ Partial Friend Class frmMain
 							
 							datNowTime = CStr(intYearP) & "/" & CStr(intMonthNum) & "/" & CStr((intMPlace - intWeekCount))
 							
-							For strNName = 0 To (mdlVirgo.intNoneLines - 1)
+							For intNLoop = 0 To (mdlVirgo.intNoneLines - 1)
 								
-								If ((datNowTime >= mdlVirgo.argNone(strNName).dtNStartDate) And (datNowTime <= mdlVirgo.argNone(strNName).dtNEndDate)) Then
+								If ((datNowTime >= mdlVirgo.argNone(intNLoop).dtNStartDate) And (datNowTime <= mdlVirgo.argNone(intNLoop).dtNEndDate)) Then
 									
-									If mdlVirgo.argNone(strNName).strNCategory = "[すべて]" Then
+									If mdlVirgo.argNone(intNLoop).strNCategory = "[すべて]" Then
 										
 										strPicStringC(intMLoop) = "&nbsp;"
 										strPicString(intMLoop) = "gcmnone.gif"
 										Exit For
 									End If
 									
-									If mdlVirgo.strCmbText(intMLoop) = mdlVirgo.argNone(strNName).strNCategory Then
+									If mdlVirgo.strCmbText(intMLoop) = mdlVirgo.argNone(intNLoop).strNCategory Then
 										
 										strPicStringC(intMLoop) = "&nbsp;"
 										strPicString(intMLoop) = "gcmnone.gif"
@@ -704,18 +704,18 @@ Partial Friend Class frmMain
 						
 						datNowTime = CStr(intYearP) & "/" & CStr(intMonthNum) & "/" & CStr((intMPlace - intWeekCount))
 						
-						For strNName = 0 To (mdlVirgo.intNoneLines - 1)
+						For intNLoop = 0 To (mdlVirgo.intNoneLines - 1)
 							
-							If ((datNowTime >= mdlVirgo.argNone(strNName).dtNStartDate) And (datNowTime <= mdlVirgo.argNone(strNName).dtNEndDate)) Then
+							If ((datNowTime >= mdlVirgo.argNone(intNLoop).dtNStartDate) And (datNowTime <= mdlVirgo.argNone(intNLoop).dtNEndDate)) Then
 								
-								If mdlVirgo.argNone(strNName).strNCategory = "[すべて]" Then
+								If mdlVirgo.argNone(intNLoop).strNCategory = "[すべて]" Then
 									
 									strPicStringC(intMLoop) = "&nbsp;"
 									strPicString(intMLoop) = "gcmnone.gif"
 									Exit For
 								End If
 								
-								If mdlVirgo.strCmbText(intMLoop) = mdlVirgo.argNone(strNName).strNCategory Then
+								If mdlVirgo.strCmbText(intMLoop) = mdlVirgo.argNone(intNLoop).strNCategory Then
 									
 									strPicStringC(intMLoop) = "&nbsp;"
 									strPicString(intMLoop) = "gcmnone.gif"
@@ -780,18 +780,18 @@ Partial Friend Class frmMain
 						
 						datNowTime = CStr(intYearP) & "/" & CStr(intMonthNum) & "/" & CStr((intMPlace - intWeekCount))
 						
-						For strNName = 0 To (mdlVirgo.intNoneLines - 1)
+						For intNLoop = 0 To (mdlVirgo.intNoneLines - 1)
 							
-							If ((datNowTime >= mdlVirgo.argNone(strNName).dtNStartDate) And (datNowTime <= mdlVirgo.argNone(strNName).dtNEndDate)) Then
+							If ((datNowTime >= mdlVirgo.argNone(intNLoop).dtNStartDate) And (datNowTime <= mdlVirgo.argNone(intNLoop).dtNEndDate)) Then
 								
-								If mdlVirgo.argNone(strNName).strNCategory = "[すべて]" Then
+								If mdlVirgo.argNone(intNLoop).strNCategory = "[すべて]" Then
 									
 									strPicStringC(intMLoop) = "&nbsp;"
 									strPicString(intMLoop) = "gcmnone.gif"
 									Exit For
 								End If
 								
-								If mdlVirgo.strCmbText(intMLoop) = mdlVirgo.argNone(strNName).strNCategory Then
+								If mdlVirgo.strCmbText(intMLoop) = mdlVirgo.argNone(intNLoop).strNCategory Then
 									
 									strPicStringC(intMLoop) = "&nbsp;"
 									strPicString(intMLoop) = "gcmnone.gif"
@@ -853,18 +853,18 @@ Partial Friend Class frmMain
 						
 						datNowTime = CStr(intYearP) & "/" & CStr(intMonthNum) & "/" & CStr((intMPlace - intWeekCount))
 						
-						For strNName = 0 To (mdlVirgo.intNoneLines - 1)
+						For intNLoop = 0 To (mdlVirgo.intNoneLines - 1)
 							
-							If ((datNowTime >= mdlVirgo.argNone(strNName).dtNStartDate) And (datNowTime <= mdlVirgo.argNone(strNName).dtNEndDate)) Then
+							If ((datNowTime >= mdlVirgo.argNone(intNLoop).dtNStartDate) And (datNowTime <= mdlVirgo.argNone(intNLoop).dtNEndDate)) Then
 								
-								If mdlVirgo.argNone(strNName).strNCategory = "[すべて]" Then
+								If mdlVirgo.argNone(intNLoop).strNCategory = "[すべて]" Then
 									
 									strPicStringC(intMLoop) = "&nbsp;"
 									strPicString(intMLoop) = "gcmnone.gif"
 									Exit For
 								End If
 								
-								If mdlVirgo.strCmbText(intMLoop) = mdlVirgo.argNone(strNName).strNCategory Then
+								If mdlVirgo.strCmbText(intMLoop) = mdlVirgo.argNone(intNLoop).strNCategory Then
 									
 									strPicStringC(intMLoop) = "&nbsp;"
 									strPicString(intMLoop) = "gcmnone.gif"
@@ -935,7 +935,7 @@ Partial Friend Class frmMain
         intLineCounter = intLineCounter + 1
         strOutputSTR(intLineCounter) = "<style type=""text/css""><!--"
         intLineCounter = intLineCounter + 1
-        strOutputSTR(intLineCounter) = "table.cal   {width:" & strInspection & ";"
+        strOutputSTR(intLineCounter) = "table.cal   {width:" & strTableWidthStyle & ";"
         intLineCounter = intLineCounter + 1
         strOutputSTR(intLineCounter) = "             border-collapse:collapse;"
         intLineCounter = intLineCounter + 1
@@ -983,9 +983,9 @@ Partial Friend Class frmMain
         intLineCounter = intLineCounter + 1
         strOutputSTR(intLineCounter) = "             border-color:" & mdlVirgo.strCellColor & ";}"
         intLineCounter = intLineCounter + 1
-        strOutputSTR(intLineCounter) = "div#memo    {" & strTitleHomei & "border-style:" & mdlVirgo.strMCellStyle & "; border-width:" & mdlVirgo.strMBorder & "pt; border-color:" & mdlVirgo.strMCellColor & ";"
+        strOutputSTR(intLineCounter) = "div#memo    {" & strMemoHeightStyle & "border-style:" & mdlVirgo.strMCellStyle & "; border-width:" & mdlVirgo.strMBorder & "pt; border-color:" & mdlVirgo.strMCellColor & ";"
         intLineCounter = intLineCounter + 1
-        strOutputSTR(intLineCounter) = "             font:" & strTitleFontStyle & strTitleFontSize & strTitleFontTitle & ";"
+        strOutputSTR(intLineCounter) = "             font:" & strMemoFontStyle & strMemoFontSize & strMemoFontName & ";"
         intLineCounter = intLineCounter + 1
         strOutputSTR(intLineCounter) = "             color:" & mdlVirgo.strMFontColor & ";"
         intLineCounter = intLineCounter + 1

@@ -530,28 +530,28 @@ ERR_GetTrialDate:
         On Error GoTo ERR_PMI
 
 
-        Dim intSize As Integer
+        Dim intRc As Integer
 
         '新しい設定を足す
-        intSize = SetIniFile(sIniPath, "FontSize", "0", "6")
-        intSize = SetIniFile(sIniPath, "FontSize", "1", "6")
-        intSize = SetIniFile(sIniPath, "FontSize", "2", "3")
-        intSize = SetIniFile(sIniPath, "FontSize", "3", "5")
-        intSize = SetIniFile(sIniPath, "FontSize", "4", "5")
-        intSize = SetIniFile(sIniPath, "FontStyle", "0", "太字")
-        intSize = SetIniFile(sIniPath, "FontStyle", "1", "太字")
-        intSize = SetIniFile(sIniPath, "FontStyle", "2", "通常")
-        intSize = SetIniFile(sIniPath, "FontStyle", "3", "通常")
-        intSize = SetIniFile(sIniPath, "FontStyle", "4", "通常")
-        intSize = SetIniFile(sIniPath, "FontAlign", "0", "中央")
-        intSize = SetIniFile(sIniPath, "FontAlign", "1", "右")
-        intSize = SetIniFile(sIniPath, "FontColor", "0", "#0000FF")
-        intSize = SetIniFile(sIniPath, "FontColor", "1", "#008000")
-        intSize = SetIniFile(sIniPath, "FontColor", "2", "#000000")
-        intSize = SetIniFile(sIniPath, "Cell", "Border", "1")
-        intSize = SetIniFile(sIniPath, "Cell", "Space", "0")
-        intSize = SetIniFile(sIniPath, "Cell", "Color", "#000000")
-        intSize = SetIniFile(sIniPath, "Title", "String", "分別ゴミの日カレンダー")
+        intRc = SetIniFile(sIniPath, "FontSize", "0", "6")
+        intRc = SetIniFile(sIniPath, "FontSize", "1", "6")
+        intRc = SetIniFile(sIniPath, "FontSize", "2", "3")
+        intRc = SetIniFile(sIniPath, "FontSize", "3", "5")
+        intRc = SetIniFile(sIniPath, "FontSize", "4", "5")
+        intRc = SetIniFile(sIniPath, "FontStyle", "0", "太字")
+        intRc = SetIniFile(sIniPath, "FontStyle", "1", "太字")
+        intRc = SetIniFile(sIniPath, "FontStyle", "2", "通常")
+        intRc = SetIniFile(sIniPath, "FontStyle", "3", "通常")
+        intRc = SetIniFile(sIniPath, "FontStyle", "4", "通常")
+        intRc = SetIniFile(sIniPath, "FontAlign", "0", "中央")
+        intRc = SetIniFile(sIniPath, "FontAlign", "1", "右")
+        intRc = SetIniFile(sIniPath, "FontColor", "0", "#0000FF")
+        intRc = SetIniFile(sIniPath, "FontColor", "1", "#008000")
+        intRc = SetIniFile(sIniPath, "FontColor", "2", "#000000")
+        intRc = SetIniFile(sIniPath, "Cell", "Border", "1")
+        intRc = SetIniFile(sIniPath, "Cell", "Space", "0")
+        intRc = SetIniFile(sIniPath, "Cell", "Color", "#000000")
+        intRc = SetIniFile(sIniPath, "Title", "String", "分別ゴミの日カレンダー")
 
 
         Exit Sub

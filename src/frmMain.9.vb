@@ -63,14 +63,14 @@ PROC_ERR:
         On Error GoTo PROC_ERR
         Dim lHolidayCount As Short
         Dim lHoliday As Short
-        Dim strType As String
+        Dim strHDate As String
         Dim strName As String
         Dim strTmpBuf As String
         Dim i As Integer
 
         strTmpBuf = ""
         strName = ""
-        strType = ""
+        strHDate = ""
 
         ' A missing file turns bytHolidayLetter off without any message.
         If Dir(strHolidayPath) = "" Then
@@ -104,13 +104,13 @@ PROC_ERR:
         FileOpen(lHoliday, strHolidayPath, OpenMode.Input)
         i = 0
         While Not EOF(lHoliday)
-            Input(lHoliday, strType)
+            Input(lHoliday, strHDate)
             Input(lHoliday, argHoliday(i).strHName)
             ' Half-width spaces are stripped from every holiday name.
             argHoliday(i).strHName = Replace(argHoliday(i).strHName, " ", "")
             ' Expects one leading character before a 10-character yyyy/MM/dd date, matching the
             ' #yyyy/MM/dd# that SetHoliday writes.
-            argHoliday(i).dtHDate = CDate(Mid(strType, 2, 10))
+            argHoliday(i).dtHDate = CDate(Mid(strHDate, 2, 10))
 
             i = i + 1
 

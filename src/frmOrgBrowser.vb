@@ -40,7 +40,7 @@ Public Class frmOrgBrowser
             MessageBox.Show(ex.Message, "印刷", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
-    Private Sub frmWebBrowser_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmOrgBrowser_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' Only the normal size is saved; a minimized or maximized size would not restore
         ' correctly.
         If Me.WindowState = FormWindowState.Normal Then
@@ -50,7 +50,7 @@ Public Class frmOrgBrowser
         End If
     End Sub
 
-    Private Sub frmWebBrowser_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmOrgBrowser_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' A saved size below MinimumSize (810 x 630) is raised to it by the form.
         Me.Width = My.Settings.WB_Width
         Me.Height = My.Settings.WB_Height
