@@ -13,7 +13,7 @@ Partial Friend Class dlgHoliday
         ' dlgCalendar is shown modally (style 1) with this form as owner. The flag is set before
         ' it opens.
         bytWhoCallCal = 0
-        VB6.ShowForm(dlgCalendar, 1, Me)
+        VB6.ShowForm(dlgCalendar, VB6.FormShowConstants.Modal, Me)
     End Sub
 
     Private Sub cmd削除_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd削除.Click
@@ -201,11 +201,8 @@ local_err:
     Private Sub OKButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OKButton.Click
         Try
             Dim ii As Short
-            Dim ival As Integer
 
-            ival = ListView1.Items.Count
-
-            If ival = 0 Then
+            If ListView1.Items.Count = 0 Then
                 ' ReDim without Preserve resets every element. With no rows one default slot
                 ' remains while intHolidayLines becomes 0.
                 ReDim argHoliday(0)

@@ -87,9 +87,7 @@ ErrSetList:
     Private Sub cmdNameChange_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdNameChange.Click
         Dim svar As Integer
         Dim strOldName As String
-        Dim strNewName As String
         strOldName = ""
-        strNewName = ""
 
         ' An empty name is not applied; the current name is put back.
         If Me.txtImageName.Text = "" Then
@@ -135,7 +133,6 @@ ErrSetList:
         End With
 
         strOldName = strAppDataPath & "\img\" & List1.Text
-        strNewName = strAppDataPath & "\img\" & Me.txtImageName.Text
 
         Try
             ' RenameFile takes only the new file name, not a path; the file stays in the img

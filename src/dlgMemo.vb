@@ -243,9 +243,8 @@ Er:
 
 		'ゴミカレンダーファイル(メモファイル)と関連付け
         If strMemoFile <> strTempMemoFile And strTempMemoFile <> "" Then
-            ' The style combines AbortRetryIgnore (2) and OkCancel (1) into 3, which is the
-            ' YesNoCancel button set. That is why the cases below test Yes and Cancel.
-            intRes = MsgBox("表示中のメモ(" & Dir$(strTempMemoFile, FileAttribute.Normal) & ")を現在のゴミカレンダーファイルに関連付けますか?", MsgBoxStyle.Question Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.OkCancel, "メモの関連付け")
+            ' The YesNoCancel button set, so the cases below test Yes and Cancel.
+            intRes = MsgBox("表示中のメモ(" & Dir$(strTempMemoFile, FileAttribute.Normal) & ")を現在のゴミカレンダーファイルに関連付けますか?", MsgBoxStyle.Question Or MsgBoxStyle.YesNoCancel, "メモの関連付け")
 
             ' No (7) matches neither case, so the dialog closes without linking and strMemoFile
             ' keeps its old file.

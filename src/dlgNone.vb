@@ -19,13 +19,13 @@ Friend Class dlgNone
     Private Sub cmdDateStart_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDateStart.Click
         ' dlgCalendar reads and writes lblDateStart when the flag is 1.
         bytWhoCallCal = 1
-        VB6.ShowForm(dlgCalendar, 1, Me)
+        VB6.ShowForm(dlgCalendar, VB6.FormShowConstants.Modal, Me)
     End Sub
 
     Private Sub cmdDateEnd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDateEnd.Click
         ' dlgCalendar reads and writes lblDateEnd when the flag is 2.
         bytWhoCallCal = 2
-        VB6.ShowForm(dlgCalendar, 1, Me)
+        VB6.ShowForm(dlgCalendar, VB6.FormShowConstants.Modal, Me)
     End Sub
 
     Private Sub cmd削除_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd削除.Click

@@ -82,14 +82,14 @@ ErrorHandler:
     End Sub
 
     ''' <summary>
-    ''' Returns 6 to let the caller go on, or vbCancel to stop it. 6 is returned when nothing
+    ''' Returns vbYes to let the caller go on, or vbCancel to stop it. vbYes is returned when nothing
     ''' changed, when the user answers No, and after a save; vbCancel also when the user answers
     ''' Yes but gives no file name.
     ''' </summary>
     Private Function CheckChanged() As Short
         Dim intAns As Short
         Try
-            CheckChanged = 6
+            CheckChanged = vbYes
             If blnChanged Then
                 intAns = MsgBox("ゴミカレンダーファイルは更新されています.変更を保存しますか?", _
                                 MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, _
@@ -402,16 +402,16 @@ ErrorHandler:
         End If
 
         For intC = 0 To 39 Step 1
-            strCategory(intC) = CStr(GetIniFile(sIniPath, "category", CStr(intC)))
+            strCategory(intC) = GetIniFile(sIniPath, "category", CStr(intC))
             ' Commas in category names are replaced, so no category read here contains a comma.
             strCategory(intC) = Replace(strCategory(intC), ",", "・")
             Application.DoEvents()
         Next intC
 
         For intC = 0 To 5 Step 1
-            strFontName(intC) = CStr(GetIniFile(sIniPath, "FontName", CStr(intC)))
-            strFontSize(intC) = CStr(GetIniFile(sIniPath, "FontSize", CStr(intC)))
-            strFontStyle(intC) = CStr(GetIniFile(sIniPath, "FontStyle", CStr(intC)))
+            strFontName(intC) = GetIniFile(sIniPath, "FontName", CStr(intC))
+            strFontSize(intC) = GetIniFile(sIniPath, "FontSize", CStr(intC))
+            strFontStyle(intC) = GetIniFile(sIniPath, "FontStyle", CStr(intC))
         Next
         ' Index 6 falls back to fixed defaults when missing. Indices 0 to 5 are taken as read.
         strM = GetIniFile(sIniPath, "FontName", "6")
@@ -443,16 +443,16 @@ ErrorHandler:
         End If
 
         For intC = 0 To 1 Step 1
-            strFontAlign(intC) = CStr(GetIniFile(sIniPath, "FontAlign", CStr(intC)))
+            strFontAlign(intC) = GetIniFile(sIniPath, "FontAlign", CStr(intC))
         Next
         For intC = 0 To 2 Step 1
-            strFontColor(intC) = CStr(GetIniFile(sIniPath, "FontColor", CStr(intC)))
+            strFontColor(intC) = GetIniFile(sIniPath, "FontColor", CStr(intC))
         Next
 
-        strCellStyle = CStr(GetIniFile(sIniPath, "Cell", "Style"))
-        strBorder = CStr(GetIniFile(sIniPath, "Cell", "Border"))
-        strCellColor = CStr(GetIniFile(sIniPath, "Cell", "Color"))
-        strTitleString = CStr(GetIniFile(sIniPath, "Title", "String"))
+        strCellStyle = GetIniFile(sIniPath, "Cell", "Style")
+        strBorder = GetIniFile(sIniPath, "Cell", "Border")
+        strCellColor = GetIniFile(sIniPath, "Cell", "Color")
+        strTitleString = GetIniFile(sIniPath, "Title", "String")
         ' CByte raises on an empty or non-numeric value. The handler then skips every read after
         ' this one.
         bytDateOption = CByte(GetIniFile(sIniPath, "Option", "SP"))
@@ -460,10 +460,10 @@ ErrorHandler:
         bytTableWidth = CByte(GetIniFile(sIniPath, "Table", "WC"))
         bytCellHeight = CByte(GetIniFile(sIniPath, "Table", "HC"))
 
-        strTableWidth = CStr(GetIniFile(sIniPath, "Table", "TW"))
-        strCellHeight = CStr(GetIniFile(sIniPath, "Table", "CH"))
+        strTableWidth = GetIniFile(sIniPath, "Table", "TW")
+        strCellHeight = GetIniFile(sIniPath, "Table", "CH")
 
-        strM = CStr(GetIniFile(sIniPath, "Table", "CW"))
+        strM = GetIniFile(sIniPath, "Table", "CW")
         ' Falls back to 1 when CW is missing or not numeric.
         If Not strM = "" And IsNumeric(strM) = True Then
             bytCellWidth = CByte(strM)
@@ -482,21 +482,21 @@ ErrorHandler:
 
         strEveryOther = GetIniFile(sIniPath, "EOD", "Base")
 
-        strM = CStr(GetIniFile(sIniPath, "Memo", "HC"))
+        strM = GetIniFile(sIniPath, "Memo", "HC")
         If Not strM = "" And IsNumeric(strM) = True Then
             bytMemoHeight = CByte(GetIniFile(sIniPath, "Memo", "HC"))
         Else
             bytMemoHeight = 0
         End If
 
-        strM = CStr(GetIniFile(sIniPath, "Memo", "MH"))
+        strM = GetIniFile(sIniPath, "Memo", "MH")
         If Not strM = "" And IsNumeric(strM) = True Then
-            strMemoHeight = CStr(GetIniFile(sIniPath, "Memo", "MH"))
+            strMemoHeight = GetIniFile(sIniPath, "Memo", "MH")
         Else
             strMemoHeight = "40"
         End If
 
-        strM = CStr(GetIniFile(sIniPath, "File", "Date"))
+        strM = GetIniFile(sIniPath, "File", "Date")
         If IsNumeric(strM) = True Then
             bytSelectSetDate = CByte(strM)
         Else

@@ -173,7 +173,6 @@ Partial Friend Class frmMain
 	
 	Private Sub frmMain_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 		Dim Cancel As Boolean = eventArgs.Cancel
-		Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
 		
 		' Saving happens below whether or not the close is cancelled here.
 		Dim answer As Short = CheckChanged()
@@ -267,11 +266,11 @@ L0:
 	End Sub
 	
 	Public Sub mnuEveryOther_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuEveryOther.Click
-		VB6.ShowForm(dlgEveryOther, 1, Me)
+		VB6.ShowForm(dlgEveryOther, VB6.FormShowConstants.Modal, Me)
 	End Sub
 	
 	Public Sub mnuFileOption_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFileOption.Click
-		VB6.ShowForm(dlgSelectSetDate, 1, Me)
+		VB6.ShowForm(dlgSelectSetDate, VB6.FormShowConstants.Modal, Me)
 	End Sub
 	
 	Public Sub mnuHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuHelp.Click
@@ -413,7 +412,7 @@ L0:
 	End Sub
 	
 	Public Sub mnuNone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuNone.Click
-		VB6.ShowForm(dlgNone, 1, Me)
+		VB6.ShowForm(dlgNone, VB6.FormShowConstants.Modal, Me)
 	End Sub
 	
 	Public Sub mnuOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuOpen.Click
