@@ -118,7 +118,7 @@ Partial Friend Class frmDesign
 		txtLocalName.Text = ""
 		
 		' This does not set blnDesignIsChanged itself. The flag becomes True only if this line, or
-		' CheckOutput at 157, actually changes a checkbox state.
+		' CheckOutput below, actually changes a checkbox state.
 		CheckLocalName.CheckState = System.Windows.Forms.CheckState.Unchecked
 		
 		CheckTableWidth.CheckState = System.Windows.Forms.CheckState.Unchecked
@@ -320,7 +320,7 @@ cmdDefault_Click_Error:
 		
 		cmbBorder.Text = strBorder
 		
-		' An unknown or empty style falls back to solid ("実線"). The memo list at 429 also accepts
+		' An unknown or empty style falls back to solid ("実線"). The memo list below also accepts
 		' outset and inset.
 		Select Case strCellStyle
 			Case "solid"
@@ -346,7 +346,7 @@ cmdDefault_Click_Error:
 		txtLocalName.Text = strLocalName
 		
 		' bytShowLocalName is converted straight to a CheckState under Option Strict Off, so 0 is
-		' Unchecked and 1 is Checked. This runs after cmbAlign_1 is filled at 318. When it is
+		' Unchecked and 1 is Checked. This runs after cmbAlign_1 is filled above. When it is
 		' checked, the handler overwrites that alignment with "右" and locks the combo.
 		CheckLocalName.CheckState = bytShowLocalName
 		
@@ -367,7 +367,7 @@ cmdDefault_Click_Error:
 		
 		
 		' The value must be numeric and at most 4 characters. For example, "1800" is kept, but
-		' "12000" or "abc" falls back to "180". The cell height at 373 uses the same rule.
+		' "12000" or "abc" falls back to "180". The cell height below uses the same rule.
 		If IsNumeric(strTableWidth) And Len(strTableWidth) < 5 Then
 			txtTableWidth.Text = strTableWidth
 		Else
@@ -468,7 +468,7 @@ cmdDefault_Click_Error:
 			CheckOutput.CheckState = System.Windows.Forms.CheckState.Checked
 		End If
 		
-		' Keep this reset last. Setting CheckLocalName at 350 and CheckOutput at 457 or 459 can
+		' Keep this reset last. Setting CheckLocalName and CheckOutput above can
 		' fire their handlers, which set blnDesignIsChanged to True. Clearing it here means
 		' loading saved values never counts as a user edit.
 		blnDesignIsChanged = False

@@ -22,7 +22,7 @@ Partial Friend Class frmMain
             ' weekday 40 and label 45. Tab 12 writes strCmbSpecial(n) and the other three at 30 +
             ' n. Every slot belongs to exactly one tab, so changing an offset must keep the ranges
             ' from overlapping. strCmbWeekName is indexed up to 54, and strCmbText, strCmbImage
-            ' and strCmbPicColor up to 59. The same index in strCmbWeekName and strCmbText is the
+            ' and strPicColor up to 59. The same index in strCmbWeekName and strCmbText is the
             ' same row only on tabs 1 and 3 to 7.
             Select Case intTabNumber
                 ' Tab 1 is the only tab whose slots start at 0: row n goes to index n in every
